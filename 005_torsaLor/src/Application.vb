@@ -1,0 +1,12 @@
+Partial Public Class Application
+    Inherits System.Windows.Application
+
+    Friend ReadOnly Property Info() As Microsoft.VisualBasic.ApplicationServices.AssemblyInfo
+        <DebuggerHidden()> _
+        Get
+            ' Builds a new AssemblyInfo for this executable on every read; nothing cached.
+            Return New Microsoft.VisualBasic.ApplicationServices.AssemblyInfo(System.Reflection.Assembly.GetExecutingAssembly())
+        End Get
+    End Property
+
+End Class

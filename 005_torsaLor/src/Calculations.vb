@@ -1,0 +1,327 @@
+Imports System.Windows.Forms
+Imports System.IO.Ports
+Imports System.Windows.Threading
+
+
+''' <summary>
+''' Shared helpers that turn the plug ON/OFF log into watt and watt-hour totals. Zone totals sum
+''' plug totals, and home totals sum zone totals.
+''' </summary>
+Public Class Calculations
+
+    '''''''''''''
+    'Calculate Watt Per Plug
+    'Watt * time = kwH = price
+    '''''''''''''
+
+    Public Shared Function CalculateWatt_PerPlug(ByVal Plug_ID As String) As Double '' (Watt*time, based on log status)
+        Dim Watt_time As Double = 0.0 'for both ON and OFF status
+        Dim kwh As Double
+        Using ctx As New talraTroModel.talraTroEntities
+
+            Dim query = From c In ctx.PLUGS Where c.ID = Plug_ID Select c
+            ' First throws if no plug has this ID, so callers must pass an existing plug ID.
+            Dim p As talraTroModel.PLUGS = query.First
+            ' The whole ENERGY table is loaded into memory and then filtered for this plug.
+            Dim query3 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True))
+            Dim query2 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False))
+
+            Dim diff As Long
+            Dim diff_hour As Double
+            For i As Integer = 0 To query3.Count - 1
+                If query2.Count > i Then
+                    Dim time_ON As DateTime = query3(i).DATE
+                    Dim time_OFF As DateTime = query2(i).DATE
+                    ' Intervals pair the i-th ON row with the i-th OFF row by position, not by
+                    ' time, so the result is only right when ON and OFF rows strictly alternate in
+                    ' stored order.
+                    diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
+                    ' Seconds become hours before multiplying by the rated watts, e.g. 100 W on
+                    ' from 08:00 to 10:30 is 9000 s, 2.5 h, 250.
+                    diff_hour = diff / 3600.0
+                    Watt_time = Watt_time + p.WATT * diff_hour
+
+                Else
+                    Dim time_ON As DateTime = query3(i).DATE
+                    Dim time_OFF As DateTime = DateTime.Now
+                    diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
+                    diff_hour = diff / 3600.0
+                    Watt_time = Watt_time + p.WATT * diff_hour
+                End If
+
+            Next
+
+            ' The sum is watts times hours, that is watt-hours, despite the variable name.
+            kwh = Watt_time
+        End Using
+
+        Return kwh
+    End Function
+
+    '''''''''''''
+    'Watt Per Plug
+    'Watt
+    '''''''''''''
+
+    Public Shared Function Watt_PerPlug(ByVal Plug_ID As String) As Double
+        Dim Watt_time As Double = 0.0
+        Dim kwh As Double
+        Using ctx As New talraTroModel.talraTroEntities
+
+            Dim query = From c In ctx.PLUGS Where c.ID = Plug_ID Select c
+            Dim p As talraTroModel.PLUGS = query.First
+            ' This is the rated load in watts, with no time factor.
+            kwh = p.WATT
+
+        End Using
+
+        Return kwh
+    End Function
+
+    '''''''''''''
+    'Calculate Watt Per Plug Per Day
+    'Watt * time = kwhPerDay = price
+    '''''''''''''
+    Public Shared Function CalculateWatt_PerPlug_perDay(ByVal Plug_ID As String) As Double '' Watt consumed per 24 hours
+        Dim Watt_time As Double = 0.0 'for both ON and OFF status    
+        Dim kwhPerDay As Double
+        Using ctx As New talraTroModel.talraTroEntities
+
+            Dim query = From c In ctx.PLUGS Where c.ID = Plug_ID Select c
+            Dim p As talraTroModel.PLUGS = query.First
+            ' Today is matched by comparing short date strings in the current culture's format, so
+            ' rows match on calendar date only.
+            Dim query3 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
+            ' query3.First is evaluated inside this filter only when query2 is enumerated. The
+            ' loop below never enumerates query2 when query3 is empty.
+            Dim query2 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString And c.DATE.TimeOfDay > query3.First.DATE.TimeOfDay))
+
+            Dim diff As Long
+            Dim diff_hour As Double
+            ' Each Count and each indexed access re-runs the deferred filter over the loaded list.
+            For i As Integer = 0 To query3.Count - 1
+
+                If query2.Count > i Then
+                    Dim time_ON As DateTime = query3(i).DATE
+                    Dim time_OFF As DateTime = query2(i).DATE
+                    diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
+                    diff_hour = diff / 3600.0
+
+                    Watt_time = Watt_time + p.WATT * diff_hour
+                Else
+                    Dim time_ON As DateTime = query3(i).DATE
+                    Dim time_OFF As DateTime = DateTime.Now
+                    diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
+                    diff_hour = diff / 3600.0
+
+                    Watt_time = Watt_time + p.WATT * diff_hour
+                End If
+
+            Next
+
+            kwhPerDay = Watt_time
+        End Using
+
+        Return kwhPerDay
+    End Function
+
+
+    '''''''''''''
+    'Calculate Watt Per Plug Per Month
+    'Watt * time = kwhPerMonth = price
+    '''''''''''''
+    Public Shared Function CalculateWatt_PerPlug_perMonth(ByVal Plug_ID As String) As Double '' Watt consumed for 30 days
+        Dim result As Double = 0.0
+        Dim kwhPerMonth As Double
+        Using ctx As New talraTroModel.talraTroEntities
+
+            Dim query = From c In ctx.PLUGS Where c.ID = Plug_ID Select c
+            Dim p As talraTroModel.PLUGS = query.First
+            ' The day count runs from the event date to today's midnight, so events from today
+            ' back 30 days (31 dates) pass, and future-dated events give a negative count and pass
+            ' too.
+            Dim query3 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
+            ' Only the time of day is compared with the first ON in the window, not the date, so
+            ' an OFF on any day in the window passes if its clock time is later.
+            Dim query2 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30 And c.DATE.TimeOfDay > query3.First.DATE.TimeOfDay))
+
+            Dim diff As Long
+            Dim diff_hour As Double
+            For i As Integer = 0 To query3.Count - 1
+
+                If query2.Count > i Then
+                    Dim time_ON As DateTime = query3(i).DATE
+                    Dim time_OFF As DateTime = query2(i).DATE
+                    diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
+                    diff_hour = diff / 3600.0
+
+                    result = result + p.WATT * diff_hour
+                Else
+                    Dim time_ON As DateTime = query3(i).DATE
+                    Dim time_OFF As DateTime = DateTime.Now
+                    diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
+                    diff_hour = diff / 3600.0
+
+                    result = result + p.WATT * diff_hour
+                End If
+
+            Next
+            kwhPerMonth = result
+        End Using
+
+        Return kwhPerMonth
+    End Function
+
+    '''''''''''''
+    'Watt Per Zone
+    'Watt
+    '''''''''''''
+
+    Public Shared Function Watt_PerZone(ByVal Zone_ID As Integer) As Double
+        Dim result As Double = 0.0
+        Dim query_zone As IQueryable(Of talraTroModel.PLUGS)
+        Using ctx As New talraTroModel.talraTroEntities
+            ' A zone with no plugs gives 0.
+            query_zone = From c In ctx.PLUGS Where c.ZONES.ID = Zone_ID Select c
+
+            For Each p As talraTroModel.PLUGS In query_zone
+                ' Each plug is read again in its own context while this query is still being
+                ' enumerated.
+                result = result + Watt_PerPlug(p.ID)
+            Next
+
+        End Using
+
+        Return result
+    End Function
+
+    '''''''''''''
+    'Calculate Watt Per Zone
+    'Watt * time = kwhPerZone = price
+    '''''''''''''
+
+    Public Shared Function CalculateWatt_PerZone(ByVal Zone_ID As Integer) As Double
+        Dim result As Double = 0.0
+        Dim query_zone As IQueryable(Of talraTroModel.PLUGS)
+        Using ctx As New talraTroModel.talraTroEntities
+            query_zone = From c In ctx.PLUGS Where c.ZONES.ID = Zone_ID Select c
+
+            For Each p As talraTroModel.PLUGS In query_zone
+                result = result + CalculateWatt_PerPlug(p.ID)
+            Next
+
+        End Using
+
+        Return result
+    End Function
+
+    '''''''''''''
+    'Calculate Watt Per zone Per Day
+    'Watt * time = kwhPerDay = price
+    '''''''''''''
+    Public Shared Function CalculateWatt_PerZone_perDay(ByVal Zone_ID As Integer) As Double '' Watt consumed per 24 hours by all plugs of the zone
+        Dim result As Double = 0.0
+        Dim query_zone As IQueryable(Of talraTroModel.PLUGS)
+        Using ctx As New talraTroModel.talraTroEntities
+            query_zone = From c In ctx.PLUGS Where c.ZONES.ID = Zone_ID Select c
+
+            For Each p As talraTroModel.PLUGS In query_zone
+                result = result + CalculateWatt_PerPlug_perDay(p.ID)
+            Next
+
+        End Using
+        Return result
+    End Function
+
+
+    '''''''''''''
+    'Calculate Watt Per Zone Per Month
+    'Watt * time = kwhPerMonth = price
+    '''''''''''''
+    Public Shared Function CalculateWatt_PerZone_perMonth(ByVal Zone_ID As Integer) As Double '' Watt consumed for 30 days
+        Dim result As Double = 0.0
+        Dim query_zone As IQueryable(Of talraTroModel.PLUGS)
+        Using ctx As New talraTroModel.talraTroEntities
+            query_zone = From c In ctx.PLUGS Where c.ZONES.ID = Zone_ID Select c
+
+            For Each p As talraTroModel.PLUGS In query_zone
+                result = result + CalculateWatt_PerPlug_perMonth(p.ID)
+            Next
+
+        End Using
+        Return result
+    End Function
+
+    '''''''''''''
+    'Watt Per Home
+    'Watt
+    '''''''''''''
+    Public Shared Function Watt_PerHome() As Double
+        Dim result As Double = 0.0
+        Using ctx As New talraTroModel.talraTroEntities
+            Dim query_home = From c In ctx.ZONES Select c
+
+            ' Plugs not linked to any zone match no zone ID, so they are left out of every home
+            ' total.
+            For Each z As talraTroModel.ZONES In query_home
+                result = result + Watt_PerZone(z.ID)
+            Next
+        End Using
+
+        Return result
+    End Function
+
+    '''''''''''''
+    'Calculate Watt Per Home
+    'Watt * time = kwhPerHome = price
+    '''''''''''''
+    Public Shared Function CalculateWatt_PerHome() As Double
+        Dim result As Double = 0.0
+        Using ctx As New talraTroModel.talraTroEntities
+            Dim query_home = From c In ctx.ZONES Select c
+
+            For Each z As talraTroModel.ZONES In query_home
+                result = result + CalculateWatt_PerZone(z.ID)
+            Next
+        End Using
+
+        Return result
+    End Function
+
+
+    '''''''''''''
+    'Calculate Watt Per Home Per Day
+    'Watt * time = kwhPerDayPerHome = price
+    '''''''''''''
+
+    Public Shared Function CalculateWatt_PerHome_perDay() As Double '' Watt consumed per 24 hours
+        Dim result As Double = 0.0
+        Using ctx As New talraTroModel.talraTroEntities
+            Dim query_home = From c In ctx.ZONES Select c
+
+            For Each z As talraTroModel.ZONES In query_home
+                result = result + CalculateWatt_PerZone_perDay(z.ID)
+            Next
+        End Using
+        Return result
+    End Function
+
+    '''''''''''''
+    'Calculate Watt Per Home Per Month
+    'Watt * time = kwhPerMonthPerHome = price
+    '''''''''''''
+    Public Shared Function CalculateWatt_PerHome_perMonth() As Double '' Watt consumed for 30 day
+        Dim result As Double = 0.0
+        Using ctx As New talraTroModel.talraTroEntities
+            Dim query_home = From c In ctx.ZONES Select c
+
+            For Each z As talraTroModel.ZONES In query_home
+                result = result + CalculateWatt_PerZone_perMonth(z.ID)
+            Next
+        End Using
+
+        Return result
+    End Function
+
+  
+End Class

@@ -1,0 +1,90 @@
+Imports torsaLor.talraTroModel
+
+''' <summary>
+''' Loads every enabled scenario, starts its monitoring and re-raises its plug signals as this
+''' class's own Shared events.
+''' </summary>
+Public Class ScenariosMonitor
+    Implements IDisposable
+
+    ' Scenarios 
+    Dim ScenariosMonList As List(Of ScenarioCl)
+
+    ' For Monitoring Stuff 
+    Public Shared Event PlugON(ByVal ZoneID As Integer, ByVal PlugID As String)
+    Public Shared Event PlugOFF(ByVal ZoneID As Integer, ByVal PlugID As String)
+
+    Public Sub Dispose() Implements System.IDisposable.Dispose
+        If ScenariosMonList IsNot Nothing Then
+            ScenariosMonList.Clear()
+        End If
+        ScenariosMonList = Nothing
+    End Sub
+
+    Public Sub New()
+        ' Scenarios 
+        ScenariosMonList = New List(Of ScenarioCl)
+    End Sub
+
+    Public Sub StartScenarios()
+
+        ' The query runs while the loop iterates, so the context must stay open until the loop
+        ' ends.
+        Using talraTroDB As New talraTroEntities
+            Dim SCSet = From c In talraTroDB.SCENARIOSSet Where c.ENABLED = True Select c
+
+            For Each CScenario In SCSet
+
+                Dim ScenarioMon As New ScenarioCl(CScenario.ID)
+
+                ScenariosMonList.Add(ScenarioMon)
+
+                ScenarioMon.StartMonitoring()
+
+                AddHandler ScenarioCl.PlugON, AddressOf Scenario_PLugON
+                AddHandler ScenarioCl.PlugOFF, AddressOf Scenario_PLugOFF
+
+            Next
+
+        End Using
+
+
+    End Sub
+
+    Public Sub Scenario_PLugON(ByVal ZoneID As Integer, ByVal PlugID As String)
+
+        RaiseEvent PlugON(ZoneID, PlugID)
+
+    End Sub
+
+    Public Sub Scenario_PLugOFF(ByVal ZoneID As Integer, ByVal PlugID As String)
+
+        RaiseEvent PlugOFF(ZoneID, PlugID)
+
+    End Sub
+
+
+    Public Sub StopScenarios()
+
+        Using talraTroDB As New talraTroEntities
+            Dim SCSet = From c In talraTroDB.SCENARIOSSet Where c.ENABLED = True Select c
+
+            For Each CScenario In SCSet
+
+                Dim ScenarioMon As New ScenarioCl(CScenario.ID)
+
+                ScenarioMon.StartMonitoring()
+
+
+            Next
+
+        End Using
+
+
+        ScenariosMonList.Clear()
+        ' The list is Nothing from here on, so StartScenarios needs a new instance.
+        ScenariosMonList = Nothing
+
+
+    End Sub
+End Class
