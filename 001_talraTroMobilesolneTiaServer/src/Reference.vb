@@ -120,14 +120,14 @@ Public Class GetHouseSettings
     End Sub
     
     <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://torsaLor_Server/IHouseSettings/PlugON", RequestNamespace:="http://torsaLor_Server", ResponseNamespace:="http://torsaLor_Server", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-    Public Sub PlugON(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal PlugID As String)
+    Public Sub PlugON(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal PlugID As String, ByVal ZoneID As Integer, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal ZoneIDSpecified As Boolean)
         ' The response carries no values, so success shows only as the absence of an
         ' exception.
-        Me.Invoke("PlugON", New Object() {PlugID})
+        Me.Invoke("PlugON", New Object() {PlugID, ZoneID, ZoneIDSpecified})
     End Sub
     
-    Public Function BeginPlugON(ByVal PlugID As String, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-        Return Me.BeginInvoke("PlugON", New Object() {PlugID}, callback, asyncState)
+    Public Function BeginPlugON(ByVal PlugID As String, ByVal ZoneID As Integer, ByVal ZoneIDSpecified As Boolean, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
+        Return Me.BeginInvoke("PlugON", New Object() {PlugID, ZoneID, ZoneIDSpecified}, callback, asyncState)
     End Function
     
     Public Sub EndPlugON(ByVal asyncResult As System.IAsyncResult)
@@ -135,12 +135,12 @@ Public Class GetHouseSettings
     End Sub
     
     <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://torsaLor_Server/IHouseSettings/PlugOFF", RequestNamespace:="http://torsaLor_Server", ResponseNamespace:="http://torsaLor_Server", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-    Public Sub PlugOFF(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal PlugID As String)
-        Me.Invoke("PlugOFF", New Object() {PlugID})
+    Public Sub PlugOFF(<System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)> ByVal PlugID As String, ByVal ZoneID As Integer, <System.Xml.Serialization.XmlIgnoreAttribute()> ByVal ZoneIDSpecified As Boolean)
+        Me.Invoke("PlugOFF", New Object() {PlugID, ZoneID, ZoneIDSpecified})
     End Sub
     
-    Public Function BeginPlugOFF(ByVal PlugID As String, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
-        Return Me.BeginInvoke("PlugOFF", New Object() {PlugID}, callback, asyncState)
+    Public Function BeginPlugOFF(ByVal PlugID As String, ByVal ZoneID As Integer, ByVal ZoneIDSpecified As Boolean, ByVal callback As System.AsyncCallback, ByVal asyncState As Object) As System.IAsyncResult
+        Return Me.BeginInvoke("PlugOFF", New Object() {PlugID, ZoneID, ZoneIDSpecified}, callback, asyncState)
     End Function
     
     Public Sub EndPlugOFF(ByVal asyncResult As System.IAsyncResult)
