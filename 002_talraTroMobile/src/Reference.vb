@@ -1,3 +1,145 @@
+''' <summary>
+''' Client side of the torsaLor service contract: one method per operation, each taking and
+''' returning the wrapped message classes below. HouseSettingsClient implements it.
+''' </summary>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0")>  _
+Public Interface IHouseSettings
+    
+    Function GetZones(ByVal request As GetZonesRequest) As GetZonesResponse
+    
+    Function GetPlugs(ByVal request As GetPlugsRequest) As GetPlugsResponse
+    
+    Function GetHomeEnergy(ByVal request As GetHomeEnergyRequest) As GetHomeEnergyResponse
+    
+    Function GetZoneEnergy(ByVal request As GetZoneEnergyRequest) As GetZoneEnergyResponse
+    
+    Function GetPlugEnergy(ByVal request As GetPlugEnergyRequest) As GetPlugEnergyResponse
+    
+    Function PlugON(ByVal request As PlugONRequest) As PlugONResponse
+    
+    Function PlugOFF(ByVal request As PlugOFFRequest) As PlugOFFResponse
+End Interface
+
+<System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0"),  _
+ System.Xml.Serialization.XmlRootAttribute(ElementName:="GetZones", [Namespace]:="http://torsaLor_Server")>  _
+Public Class GetZonesRequest
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+End Class
+
+<System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0"),  _
+ System.Xml.Serialization.XmlRootAttribute(ElementName:="GetZonesResponse", [Namespace]:="http://torsaLor_Server")>  _
+Public Class GetZonesResponse
+    
+    ''' <summary>
+    ''' The server writes each zone as a string item in the serialization arrays namespace; with
+    ''' any other item namespace the array reads back empty.
+    ''' </summary>
+    <System.Xml.Serialization.XmlArrayAttribute(IsNullable:=true, [Namespace]:="http://torsaLor_Server", Order:=0),  _
+     System.Xml.Serialization.XmlArrayItemAttribute([Namespace]:="http://schemas.microsoft.com/2003/10/Serialization/Arrays")>  _
+    Public GetZonesResult() As String
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+    
+    Public Sub New(ByVal GetZonesResult() As String)
+        MyBase.New
+        Me.GetZonesResult = GetZonesResult
+    End Sub
+End Class
+
+<System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0"),  _
+ System.Xml.Serialization.XmlRootAttribute(ElementName:="GetPlugs", [Namespace]:="http://torsaLor_Server")>  _
+Public Class GetPlugsRequest
+    
+    <System.Xml.Serialization.XmlElementAttribute([Namespace]:="http://torsaLor_Server", Order:=0)>  _
+    Public ZoneID As Integer
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+    
+    Public Sub New(ByVal ZoneID As Integer)
+        MyBase.New
+        Me.ZoneID = ZoneID
+    End Sub
+End Class
+
+<System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0"),  _
+ System.Xml.Serialization.XmlRootAttribute(ElementName:="GetPlugsResponse", [Namespace]:="http://torsaLor_Server")>  _
+Public Class GetPlugsResponse
+    
+    ''' <summary>
+    ''' Each plug comes as a Plugs_Struct element in the server's data contract namespace.
+    ''' </summary>
+    <System.Xml.Serialization.XmlArrayAttribute(IsNullable:=true, [Namespace]:="http://torsaLor_Server", Order:=0),  _
+     System.Xml.Serialization.XmlArrayItemAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/torsaLor.torsaLor_Server")>  _
+    Public GetPlugsResult() As Plugs_Struct
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+    
+    Public Sub New(ByVal GetPlugsResult() As Plugs_Struct)
+        MyBase.New
+        Me.GetPlugsResult = GetPlugsResult
+    End Sub
+End Class
+
+<System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0"),  _
+ System.Xml.Serialization.XmlRootAttribute(ElementName:="GetHomeEnergy", [Namespace]:="http://torsaLor_Server")>  _
+Public Class GetHomeEnergyRequest
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+End Class
+
+<System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0"),  _
+ System.Xml.Serialization.XmlRootAttribute(ElementName:="GetZoneEnergy", [Namespace]:="http://torsaLor_Server")>  _
+Public Class GetZoneEnergyRequest
+    
+    <System.Xml.Serialization.XmlElementAttribute([Namespace]:="http://torsaLor_Server", Order:=0)>  _
+    Public ZoneID As Integer
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+    
+    Public Sub New(ByVal ZoneID As Integer)
+        MyBase.New
+        Me.ZoneID = ZoneID
+    End Sub
+End Class
+
+<System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0"),  _
+ System.Xml.Serialization.XmlRootAttribute(ElementName:="PlugONResponse", [Namespace]:="http://torsaLor_Server")>  _
+Public Class PlugONResponse
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+End Class
+
+<System.Diagnostics.DebuggerStepThroughAttribute(),  _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "3.0.0.0"),  _
+ System.Xml.Serialization.XmlRootAttribute(ElementName:="PlugOFFResponse", [Namespace]:="http://torsaLor_Server")>  _
+Public Class PlugOFFResponse
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+End Class
 
 ''' <summary>
 ''' Response body for GetHomeEnergy. The root element name and namespace must match the server's
