@@ -39,7 +39,8 @@ Public Class ScenarioCl
                                     Where c.SCENARIOS.ID = ScenarioID
                                     Select c)
 
-            For Each scenariounit In myscenario_units
+            ' Read to the end first: the plug query below runs on the same connection.
+            For Each scenariounit In myscenario_units.ToList
                 Dim myplugid As String = (scenariounit.PLUG_ID)
                 Dim myzoneid As Integer = (scenariounit.ZONE_ID)
 

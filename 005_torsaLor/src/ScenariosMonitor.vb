@@ -66,19 +66,11 @@ Public Class ScenariosMonitor
 
     Public Sub StopScenarios()
 
-        Using talraTroDB As New talraTroEntities
-            Dim SCSet = From c In talraTroDB.SCENARIOSSet Where c.ENABLED = True Select c
+        For Each ScenarioMon In ScenariosMonList
 
-            For Each CScenario In SCSet
+            ScenarioMon.StopMonitoring()
 
-                Dim ScenarioMon As New ScenarioCl(CScenario.ID)
-
-                ScenarioMon.StartMonitoring()
-
-
-            Next
-
-        End Using
+        Next
 
 
         ScenariosMonList.Clear()
