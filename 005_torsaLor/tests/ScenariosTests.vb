@@ -27,11 +27,17 @@ Public Class ScenariosTests
         Next
     End Sub
 
-    ' A whole second 3 s from now, for a scenario's TIME.
-    Private Shared Function Soon() As Date
-        Dim t = Date.Now.AddSeconds(3)
+    ' A whole second some seconds from now, for a scenario's TIME.
+    Private Shared Function Soon(seconds As Integer) As Date
+        Dim t = Date.Now.AddSeconds(seconds)
         Return t.AddMilliseconds(-t.Millisecond)
     End Function
+
+    ' Waits for the middle of a second: monitors started then tick mid-second, where a tick that comes
+    ' a little over 1 s after the last one can't skip the scenario's second.
+    Private Shared Sub WaitMidSecond()
+        Threading.Thread.Sleep((1500 - Date.Now.Millisecond) Mod 1000)
+    End Sub
 
     ' Runs the message loop until past the scenario's second.
     Private Shared Sub PumpPast(t As Date)
@@ -104,7 +110,7 @@ Public Class ScenariosTests
     ' The issue's fault: a scenario disabled in the dialog kept switching after it closed.
     <Fact>
     Public Sub ClosingTheDialogRestartsTheMonitor()
-        Dim t = Soon()
+        Dim t = Soon(6)
         AddPlug("P1", 1, 60, 3, False)
         AddPlug("P2", 1, 60, 5, False)
         AddScenario(1, "ON", t, True, "P2")
@@ -125,6 +131,7 @@ Public Class ScenariosTests
             frm.chcEnabled.Checked = True
             frm.btnActivePlug.PerformClick()
             frm.btnSave.PerformClick()
+            WaitMidSecond()
             frm.btnExit.PerformClick()
         End Using
         PumpPast(t)
@@ -137,7 +144,7 @@ Public Class ScenariosTests
 
     <Fact>
     Public Sub AtItsSecondAnEnabledScenarioSwitchesItsPlugs_AStoppedOneDoesNothing()
-        Dim t = Soon()
+        Dim t = Soon(3)
         AddPlug("P1", 1, 60, 3, False)
         AddPlug("P2", 2, 60, 5, False)
         AddPlug("P3", 2, 60, 7, True)
@@ -157,6 +164,7 @@ Public Class ScenariosTests
         AddHandler ScenariosMonitor.PlugOFF, offSignal
         Dim monitor As New ScenariosMonitor
         Try
+            WaitMidSecond()
             monitor.StartScenarios()
             PumpPast(t)
         Finally
