@@ -9,13 +9,8 @@ Imports Xunit
 ''' </summary>
 Public Class CalculationsTests
 
-    ' Each test starts from empty ZONES, PLUGS and ENERGY tables.
     Public Sub New()
-        Using db As New talraTroEntities
-            db.ExecuteStoreCommand("DELETE FROM ENERGY")
-            db.ExecuteStoreCommand("DELETE FROM PLUGS")
-            db.ExecuteStoreCommand("DELETE FROM ZONES")
-        End Using
+        EmptyTables()
     End Sub
 
     ' Today (days 0) or another day, at the given hour.
@@ -23,29 +18,16 @@ Public Class CalculationsTests
         Return Date.Today.AddDays(days).AddHours(hours)
     End Function
 
-    ' A plug of the given watts in zone (0: in none), switched on and off at the given times in turn.
-    Private Shared Sub AddPlug(id As String, zone As Integer, watt As Decimal, ParamArray onOff As Date())
-        Using db As New talraTroEntities
-            Dim p = PLUGS.CreatePLUGS(id, "Plug " & id, watt, 1, False)
-            db.AddToPLUGS(p)
-            If zone > 0 Then p.ZONES = If((From z In db.ZONES Where z.ID = zone).FirstOrDefault, ZONES.CreateZONES(zone, 1))
-            For i = 0 To onOff.Length - 1
-                p.ENERGY.Add(ENERGY.CreateENERGY(id, onOff(i), i Mod 2 = 0))
-            Next
-            db.SaveChanges()
-        End Using
-    End Sub
-
     ' Zone 1: A, 100 W on for 2.5 h and B, 50 W on for 2 h today; zone 2: C, 20 W on for 1 h today.
     Private Shared Sub TwoZones()
-        AddPlug("A", 1, 100, At(0, 8), At(0, 10.5))
-        AddPlug("B", 1, 50, At(0, 9), At(0, 11))
-        AddPlug("C", 2, 20, At(0, 8), At(0, 9))
+        AddPlug("A", 1, 100, 1, False, At(0, 8), At(0, 10.5))
+        AddPlug("B", 1, 50, 1, False, At(0, 9), At(0, 11))
+        AddPlug("C", 2, 20, 1, False, At(0, 8), At(0, 9))
     End Sub
 
     <Fact>
     Public Sub EnergyPerPlug()
-        AddPlug("A", 1, 100, At(0, 8), At(0, 10.5))
+        AddPlug("A", 1, 100, 1, False, At(0, 8), At(0, 10.5))
 
         Assert.Equal(100.0, Calculations.Watt_PerPlug("A"))
         Assert.Equal(250.0, Calculations.CalculateWatt_PerPlug("A"), 6)
@@ -77,7 +59,7 @@ Public Class CalculationsTests
     Public Sub PlugStillOnCountsUntilNow()
         ' on since an hour ago, or since midnight in the first hour of the day
         Dim since = If(Date.Now.Hour >= 1, Date.Now.AddHours(-1), Date.Today)
-        AddPlug("A", 1, 100, since)
+        AddPlug("A", 1, 100, 1, False, since)
 
         Dim untilNow = Function() 100 * (Date.Now - since).TotalHours
         Assert.Equal(untilNow(), Calculations.CalculateWatt_PerPlug("A"), 1.0)
@@ -89,8 +71,8 @@ Public Class CalculationsTests
     Public Sub RowsOfOtherPlugsAndOtherDaysAreLeftOut()
         ' A: 1 h 40 days ago, 2 h 3 days ago, 2.5 h today; B's rows fall at the same times
         Dim times = {At(-40, 8), At(-40, 9), At(-3, 8), At(-3, 10), At(0, 8), At(0, 10.5)}
-        AddPlug("A", 1, 100, times)
-        AddPlug("B", 1, 1000, times)
+        AddPlug("A", 1, 100, 1, False, times)
+        AddPlug("B", 1, 1000, 1, False, times)
 
         Assert.Equal(550.0, Calculations.CalculateWatt_PerPlug("A"), 6)
         Assert.Equal(250.0, Calculations.CalculateWatt_PerPlug_perDay("A"), 6)
@@ -103,7 +85,7 @@ Public Class CalculationsTests
             db.AddToZONES(ZONES.CreateZONES(3, 1))
             db.SaveChanges()
         End Using
-        AddPlug("D", 0, 1000, At(0, 8), At(0, 9))
+        AddPlug("D", 0, 1000, 1, False, At(0, 8), At(0, 9))
 
         Assert.Equal(0.0, Calculations.Watt_PerZone(3))
         Assert.Equal(0.0, Calculations.CalculateWatt_PerZone(3))

@@ -1,36 +1,14 @@
-Imports System.Configuration
-Imports System.IO
-Imports System.Reflection
-Imports System.Threading
 Imports System.Web.Services.Protocols
 Imports talraTro_Mobile.solneTiaServer
-Imports torsaLor.talraTroModel
 Imports Xunit
 
 ''' <summary>
-''' The SOAP service, started in the test process as torsaLorServer starts it.
+''' The SOAP service in the test process; the first use of 001's proxy makes one.
 ''' </summary>
 Public Class ServerFixture
     Implements IDisposable
 
-    Private Server As torsaLor_Server.Server
-
-    Public Sub New()
-        ' Server waits for Enter once the service is open: an empty input lets it return. It opens on
-        ' a thread of its own, as in torsaLorServer: under Mono that leaves a transaction open on the
-        ' opening thread, which the tests' queries would otherwise join.
-        Console.SetIn(New StringReader(""))
-        Dim opening As New Thread(Sub() Server = New torsaLor_Server.Server())
-        opening.Start()
-        opening.Join()
-        ' Mono's System.Web, which 001's proxy loads, puts a configuration system of its own in place
-        ' of the application's, one that doesn't read this config file (talraTroEntities would not be
-        ' found): a first proxy is made here and the application's system put back.
-        Dim configSystem = GetType(ConfigurationManager).GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static)
-        Dim appConfig = configSystem.GetValue(Nothing)
-        Call New GetHouseSettings().Dispose()
-        configSystem.SetValue(Nothing, appConfig)
-    End Sub
+    Private ReadOnly Server As torsaLor_Server.Server = StartServer(Sub() Call New GetHouseSettings().Dispose())
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Server.Dispose()
@@ -45,48 +23,9 @@ Public Class ServiceTests
 
     Private ReadOnly Service As New GetHouseSettings()
 
-    ' Zone 1: lamp (60 W, code 3) on from 8:00 to 10:00 yesterday and fan (100 W, code 4) never on; zone 2 is empty.
     Public Sub New(fixture As ServerFixture)
-        Using db As New talraTroEntities
-            db.ExecuteStoreCommand("DELETE FROM ENERGY")
-            db.ExecuteStoreCommand("DELETE FROM PLUGS")
-            db.ExecuteStoreCommand("DELETE FROM ZONES")
-            Dim zone1 = ZONES.CreateZONES(1, 1)
-            db.AddToZONES(ZONES.CreateZONES(2, 1))
-            Dim lamp = PLUGS.CreatePLUGS("lamp", "Lamp", 60, 3, False)
-            lamp.ENERGY.Add(ENERGY.CreateENERGY("lamp", Date.Today.AddHours(-16), True))
-            lamp.ENERGY.Add(ENERGY.CreateENERGY("lamp", Date.Today.AddHours(-14), False))
-            zone1.PLUGS.Add(lamp)
-            zone1.PLUGS.Add(PLUGS.CreatePLUGS("fan", "Fan", 100, 4, False))
-            db.AddToZONES(zone1)
-            db.SaveChanges()
-        End Using
+        AddLampAndFan()
     End Sub
-
-    ' Runs the call and returns what the device stand-ins printed meanwhile.
-    Private Shared Function DeviceOutput(ByVal thecall As Action) As String
-        Dim saved = Console.Out
-        Dim printed As New StringWriter()
-        Console.SetOut(printed)
-        Try
-            thecall()
-        Finally
-            Console.SetOut(saved)
-        End Try
-        Return printed.ToString()
-    End Function
-
-    Private Shared Function LampLog() As List(Of Boolean)
-        Using db As New talraTroEntities
-            Return (From e In db.ENERGY Where e.PLUG_ID = "lamp" Order By e.DATE Select e.ACTION).ToList()
-        End Using
-    End Function
-
-    Private Shared Function LampStatus() As Boolean
-        Using db As New talraTroEntities
-            Return (From p In db.PLUGS Where p.ID = "lamp").First.STATUS
-        End Using
-    End Function
 
     <Fact>
     Public Sub GetZonesListsTheZoneIDs()

@@ -16,12 +16,12 @@ Friend Module TestData
         End Using
     End Sub
 
-    ' A plug in zone with the given watts, device code and status, switched on and off at the given times in turn.
+    ' A plug in zone (0: in none) with the given watts, device code and status, switched on and off at the given times in turn.
     Sub AddPlug(id As String, zone As Integer, watt As Decimal, code As Integer, status As Boolean, ParamArray onOff As Date())
         Using db As New talraTroEntities
             Dim p = PLUGS.CreatePLUGS(id, "Plug " & id, watt, code, status)
             db.AddToPLUGS(p)
-            p.ZONES = If((From z In db.ZONES Where z.ID = zone).FirstOrDefault, ZONES.CreateZONES(zone, 1))
+            If zone > 0 Then p.ZONES = If((From z In db.ZONES Where z.ID = zone).FirstOrDefault, ZONES.CreateZONES(zone, 1))
             For i = 0 To onOff.Length - 1
                 p.ENERGY.Add(ENERGY.CreateENERGY(id, onOff(i), i Mod 2 = 0))
             Next
