@@ -7,7 +7,7 @@ Imports Xunit
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The torsaLor service in the test process; its first call, through HouseSettingsClient.
+''' The torsaLor service in the test process; the client's first use is a call through HouseSettingsClient.
 ''' </summary>
 Public Class ServerFixture
     Implements IDisposable

@@ -3,7 +3,7 @@ Imports talraTro_Mobile.solneTiaServer
 Imports Xunit
 
 ''' <summary>
-''' The SOAP service in the test process; the first use of 001's proxy makes one.
+''' The SOAP service in the test process; the client's first use is making 001's proxy.
 ''' </summary>
 Public Class ServerFixture
     Implements IDisposable
