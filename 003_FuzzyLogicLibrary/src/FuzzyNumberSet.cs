@@ -109,8 +109,9 @@ namespace Fuzzy_Logic_Library
 			{ 
 				// Defines a local FuzzyNumber object for the current entry. 
 				FuzzyNumber fNum1=(FuzzyNumber) FuzzyArray[fNum]; 
-				// Compares the FuzzyNumber number with the FuzzySetValue. If they are equal, then that is the current term. 
-				if(fNum1.Number==FuzzySetValue) return fNum1.Name; 
+				// Compares the FuzzyNumber number with the FuzzySetValue. If they are equal and the range holds the value, then that is the current term
+				// (a range that leaves the value out has its Number reset to 0, which a value of 0 would match). 
+				if(fNum1.Number==FuzzySetValue && fNum1.Minimum<=FuzzySetValue && fNum1.Maximum>=FuzzySetValue) return fNum1.Name; 
 			} 
 			// Returns a null.
 			return null; 

@@ -86,6 +86,18 @@ namespace Fuzzy_Logic_Library.Tests
 		}
 
 		[Fact]
+		public void ZeroIsTheTermOfTheRangeHoldingIt()
+		{
+			// Hot's range leaves 0 out, so its Number is reset to 0 too.
+			FuzzyNumberSet set=Set(Term("Hot",25,40,1),Term("Cold",-10,10,1));
+			set.FuzzySetValue=0;
+			Assert.Equal("Cold",set.GetTerm());
+			set=Set(Term("Hot",25,40,1));
+			set.FuzzySetValue=0;
+			Assert.Null(set.GetTerm());
+		}
+
+		[Fact]
 		public void ZeroMeansNoBound()
 		{
 			FuzzySetParameters none=new FuzzySetParameters();
