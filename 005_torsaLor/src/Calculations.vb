@@ -22,9 +22,8 @@ Public Class Calculations
             Dim query = From c In ctx.PLUGS Where c.ID = Plug_ID Select c
             ' First throws if no plug has this ID, so callers must pass an existing plug ID.
             Dim p As talraTroModel.PLUGS = query.First
-            ' The whole ENERGY table is loaded into memory and then filtered for this plug.
-            Dim query3 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True))
-            Dim query2 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False))
+            Dim query3 = StateChanges(ctx, Plug_ID, DateTime.MinValue).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True))
+            Dim query2 = StateChanges(ctx, Plug_ID, DateTime.MinValue).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False))
 
             Dim diff As Long
             Dim diff_hour As Double
@@ -32,9 +31,8 @@ Public Class Calculations
                 If query2.Count > i Then
                     Dim time_ON As DateTime = query3(i).DATE
                     Dim time_OFF As DateTime = query2(i).DATE
-                    ' Intervals pair the i-th ON row with the i-th OFF row by position, not by
-                    ' time, so the result is only right when ON and OFF rows strictly alternate in
-                    ' stored order.
+                    ' ON and OFF rows strictly alternate in StateChanges, so the i-th OFF ends the
+                    ' i-th ON.
                     diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
                     ' Seconds become hours before multiplying by the rated watts, e.g. 100 W on
                     ' from 08:00 to 10:30 is 9000 s, 2.5 h, 250.
@@ -56,6 +54,19 @@ Public Class Calculations
         End Using
 
         Return kwh
+    End Function
+
+    ''' <summary>
+    ''' The plug's log rows from StartDate on, oldest first, that change its state: an ON while it
+    ''' is off, an OFF while it is on. A plug that is on at StartDate begins with an ON at StartDate.
+    ''' </summary>
+    Private Shared Function StateChanges(ByVal ctx As talraTroModel.talraTroEntities, ByVal Plug_ID As String, ByVal StartDate As DateTime) As List(Of talraTroModel.ENERGY)
+        Dim log = (From c In ctx.ENERGY Where c.PLUG_ID = Plug_ID Order By c.DATE Select c).ToList
+        Dim changes = log.Where(Function(c, i) c.ACTION <> (i > 0 AndAlso log(i - 1).ACTION)).ToList
+        Dim before = changes.LastOrDefault(Function(c) c.DATE < StartDate)
+        changes = changes.Where(Function(c) c.DATE >= StartDate).ToList
+        If before IsNot Nothing AndAlso before.ACTION Then changes.Insert(0, talraTroModel.ENERGY.CreateENERGY(Plug_ID, StartDate, True))
+        Return changes
     End Function
 
     '''''''''''''
@@ -91,10 +102,8 @@ Public Class Calculations
             Dim p As talraTroModel.PLUGS = query.First
             ' Today is matched by comparing short date strings in the current culture's format, so
             ' rows match on calendar date only.
-            Dim query3 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
-            ' query3.First is evaluated inside this filter only when query2 is enumerated. The
-            ' loop below never enumerates query2 when query3 is empty.
-            Dim query2 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString And c.DATE.TimeOfDay > query3.First.DATE.TimeOfDay))
+            Dim query3 = StateChanges(ctx, Plug_ID, DateTime.Today).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
+            Dim query2 = StateChanges(ctx, Plug_ID, DateTime.Today).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
 
             Dim diff As Long
             Dim diff_hour As Double
@@ -140,10 +149,8 @@ Public Class Calculations
             ' The day count runs from the event date to today's midnight, so events from today
             ' back 30 days (31 dates) pass, and future-dated events give a negative count and pass
             ' too.
-            Dim query3 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
-            ' Only the time of day is compared with the first ON in the window, not the date, so
-            ' an OFF on any day in the window passes if its clock time is later.
-            Dim query2 = (From c In ctx.ENERGY Select c).ToList.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30 And c.DATE.TimeOfDay > query3.First.DATE.TimeOfDay))
+            Dim query3 = StateChanges(ctx, Plug_ID, DateAndTime.Now.Date.AddDays(-30)).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
+            Dim query2 = StateChanges(ctx, Plug_ID, DateAndTime.Now.Date.AddDays(-30)).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
 
             Dim diff As Long
             Dim diff_hour As Double

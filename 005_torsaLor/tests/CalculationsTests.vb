@@ -80,6 +80,33 @@ Public Class CalculationsTests
     End Sub
 
     <Fact>
+    Public Sub RowsThatRepeatTheStateChangeNothing()
+        ' A, 100 W: OFF at 7:00, ON at 8:00 and again at 9:00, OFF at 10:30 today, so on for 2.5 h
+        AddPlug("A", 1, 100, 1, False)
+        Using db As New talraTroEntities
+            For Each row In {(7.0, False), (8.0, True), (9.0, True), (10.5, False)}
+                db.AddToENERGY(ENERGY.CreateENERGY("A", At(0, row.Item1), row.Item2))
+            Next
+            db.SaveChanges()
+        End Using
+
+        Assert.Equal(250.0, Calculations.CalculateWatt_PerPlug("A"), 6)
+        Assert.Equal(250.0, Calculations.CalculateWatt_PerPlug_perDay("A"), 6)
+        Assert.Equal(250.0, Calculations.CalculateWatt_PerPlug_perMonth("A"), 6)
+    End Sub
+
+    <Fact>
+    Public Sub OnOverMidnightCountsTodaysPartForTheDay()
+        ' A: on from 20:00 yesterday to 7:00 today; B: on since 20:00 yesterday
+        AddPlug("A", 1, 100, 1, False, At(-1, 20), At(0, 7))
+        AddPlug("B", 1, 100, 1, True, At(-1, 20))
+
+        Assert.Equal(1100.0, Calculations.CalculateWatt_PerPlug_perMonth("A"), 6)
+        Assert.Equal(700.0, Calculations.CalculateWatt_PerPlug_perDay("A"), 6)
+        Assert.Equal(100 * (Date.Now - Date.Today).TotalHours, Calculations.CalculateWatt_PerPlug_perDay("B"), 1.0)
+    End Sub
+
+    <Fact>
     Public Sub ZoneWithNoPlugsGivesZero_PlugInNoZoneIsLeftOutOfHome()
         Using db As New talraTroEntities
             db.AddToZONES(ZONES.CreateZONES(3, 1))
