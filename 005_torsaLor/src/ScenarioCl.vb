@@ -11,6 +11,10 @@ Public Class ScenarioCl
     ''' </summary>
     Private ZonesID As List(Of Integer)
     Private TimerMonitor As Timer
+    ''' <summary>
+    ''' The second of the previous tick, or the start of monitoring.
+    ''' </summary>
+    Private LastTick As DateTime
 
     ''' <summary>
     ''' These events are shared, so listeners hear from every scenario instance.
@@ -59,20 +63,24 @@ Public Class ScenarioCl
     End Sub
 
     Public Sub StartMonitoring()
+        LastTick = DateTime.Now
         TimerMonitor.Start()
     End Sub
 
     Private Sub TimerMonitor_Tick(sender As Object, e As EventArgs)
-        Dim timestart As New TimeSpan
         ' Only the time of day is compared, so the scenario repeats daily.
         Dim timescenario As TimeSpan = New TimeSpan(Me.ScenarioTIME.Hour, Me.ScenarioTIME.Minute, Me.ScenarioTIME.Second)
+        ' The scheduled second next after the previous tick.
+        Dim timestart As DateTime = LastTick.Date.Add(timescenario)
+        If timestart <= LastTick Then timestart = timestart.AddDays(1)
         Dim Counter As Integer
         Dim timeend As TimeSpan = New TimeSpan(DateAndTime.Now.Hour, DateAndTime.Now.Minute, DateAndTime.Now.Second)
+        LastTick = DateAndTime.Now.Date.Add(timeend)
 
-        ' Fires only when a tick lands in the exact scheduled second, e.g. 07:30:00 against
-        ' 07:30:00; ticks at 07:29:59 and 07:30:01 do nothing, and a tick that skips that second
-        ' misses the run for the day.
-        If (timescenario.Subtract(timeend) = timestart) Then
+        ' Fires on the first tick in or after the scheduled second, e.g. 07:30:00 at a tick at
+        ' 07:30:00, or at 07:30:01 when no tick fell in 07:30:00; a later tick in the same second
+        ' does nothing.
+        If (timestart <= LastTick) Then
             Counter = 0
 
             For Each plug In Me.PlugsList

@@ -16,7 +16,7 @@ Public Class ScenariosMonitor
 
     Public Sub Dispose() Implements System.IDisposable.Dispose
         If ScenariosMonList IsNot Nothing Then
-            ScenariosMonList.Clear()
+            StopScenarios()
         End If
         ScenariosMonList = Nothing
     End Sub
@@ -27,6 +27,10 @@ Public Class ScenariosMonitor
     End Sub
 
     Public Sub StartScenarios()
+
+        ' ScenarioCl's events are shared: one handler hears every scenario.
+        AddHandler ScenarioCl.PlugON, AddressOf Scenario_PLugON
+        AddHandler ScenarioCl.PlugOFF, AddressOf Scenario_PLugOFF
 
         ' The query runs while the loop iterates, so the context must stay open until the loop
         ' ends.
@@ -40,9 +44,6 @@ Public Class ScenariosMonitor
                 ScenariosMonList.Add(ScenarioMon)
 
                 ScenarioMon.StartMonitoring()
-
-                AddHandler ScenarioCl.PlugON, AddressOf Scenario_PLugON
-                AddHandler ScenarioCl.PlugOFF, AddressOf Scenario_PLugOFF
 
             Next
 
@@ -71,6 +72,8 @@ Public Class ScenariosMonitor
             ScenarioMon.StopMonitoring()
 
         Next
+        RemoveHandler ScenarioCl.PlugON, AddressOf Scenario_PLugON
+        RemoveHandler ScenarioCl.PlugOFF, AddressOf Scenario_PLugOFF
 
 
         ScenariosMonList.Clear()

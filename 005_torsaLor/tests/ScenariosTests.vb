@@ -142,9 +142,27 @@ Public Class ScenariosTests
         Assert.Empty(Plug("P2").ENERGY)
     End Sub
 
+    ' The message loop is busy through the scenario's second, so no tick falls in it.
+    <Fact>
+    Public Sub ATickAfterTheScenariosSecondStillRunsIt()
+        Dim t = Soon(3)
+        AddPlug("P1", 1, 60, 3, False)
+        AddScenario(1, "ON", t, True, "P1")
+        Dim monitor As New ScenariosMonitor
+        Try
+            monitor.StartScenarios()
+            Threading.Thread.Sleep(t.AddSeconds(1.5) - Date.Now)
+            Pump(1.5)
+        Finally
+            monitor.StopScenarios()
+        End Try
+
+        Assert.True(Plug("P1").STATUS)
+    End Sub
+
     <Fact>
     Public Sub AtItsSecondAnEnabledScenarioSwitchesItsPlugs_AStoppedOneDoesNothing()
-        Dim t = Soon(3)
+        Dim t = Soon(4)
         AddPlug("P1", 1, 60, 3, False)
         AddPlug("P2", 2, 60, 5, False)
         AddPlug("P3", 2, 60, 7, True)
@@ -162,6 +180,10 @@ Public Class ScenariosTests
         Dim offSignal As ScenariosMonitor.PlugOFFEventHandler = Sub(zone, plugID) signals.Add("OFF " & zone & " " & plugID)
         AddHandler ScenariosMonitor.PlugON, onSignal
         AddHandler ScenariosMonitor.PlugOFF, offSignal
+        ' a monitor started and stopped before forwards nothing
+        Dim earlier As New ScenariosMonitor
+        earlier.StartScenarios()
+        earlier.StopScenarios()
         Dim monitor As New ScenariosMonitor
         Try
             WaitMidSecond()
@@ -186,7 +208,7 @@ Public Class ScenariosTests
         Assert.Contains("house 1 unit 5 TurnOn", commands)
         Assert.Contains("house 1 unit 7 TurnOff", commands)
         Assert.DoesNotContain("unit 9", commands)
-        Assert.Equal({"OFF 2 P3", "ON 1 P1", "ON 2 P2"}, signals.Distinct.OrderBy(Function(s) s))
+        Assert.Equal({"OFF 2 P3", "ON 1 P1", "ON 2 P2"}, signals.OrderBy(Function(s) s))
 
         Dim shown = System.Windows.Forms.Application.OpenForms.Cast(Of Form).SelectMany(Function(f) f.Controls.OfType(Of Label)).Select(Function(l) l.Text).ToList
         Assert.Contains("Scheduler 1", shown)
