@@ -179,7 +179,8 @@ Public Class WF_Scenarios
                 dbp.ACTION = txt_action.Text
                 dbp.TIME = txt_time.Value
                 dbp.ENABLED = chcEnabled.Checked
-                If ActivePlug <> "" Then
+                ' A plug already linked to this scenario is not linked again.
+                If ActivePlug <> "" AndAlso Not (From u In context.SCENARIO_UNITSSet Where u.SCENARIOS.ID = iScenario And u.PLUG_ID = ActivePlug).Any Then
                     Dim dbp1 As New SCENARIO_UNITS()
 
                     Dim sq = From c In context.SCENARIO_UNITSSet Order By c.ID Descending Take (1)

@@ -78,6 +78,9 @@ Public Class ScenariosTests
             frm.chcEnabled.Checked = True
             frm.btnActivePlug.PerformClick()
             frm.btnSave.PerformClick()
+            ' opened and saved again, e.g. after changing the time
+            CType(frm.pnl_scenarios.Controls(0), Button).PerformClick()
+            frm.btnSave.PerformClick()
             Using db As New talraTroEntities
                 Dim s = db.SCENARIOSSet.Include("SCENARIO_UNITS").Single
                 Assert.Equal({"1", "ON", at.TimeOfDay.ToString, "True"}, {s.ID.ToString, s.ACTION, s.TIME.TimeOfDay.ToString, s.ENABLED.ToString})
