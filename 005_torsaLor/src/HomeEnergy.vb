@@ -26,8 +26,8 @@ Public Class HomeEnergy
 
         meter.Value = Calculations.Watt_PerHome()
         ' The dial opens at half scale: 300 W gives a 0 to 600 range, and a first reading of 0
-        ' gives a maximum of 0.
-        meter.MaxValue = meter.Value * 2
+        ' keeps the range it has.
+        If meter.Value > 0 Then meter.MaxValue = meter.Value * 2
 
         led.Text = Calculations.CalculateWatt_PerHome()
         _IsStarted = True

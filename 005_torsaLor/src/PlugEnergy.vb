@@ -9,8 +9,8 @@ Public Class PlugEnergy
     Public Sub StartMonitoring()
         meter.Value = Watt_PerPlug(_PlugID)
         ' Dial range becomes zero to twice the starting reading, so the needle starts mid-scale;
-        ' 150 gives 300.
-        meter.MaxValue = (meter.Value * 2)
+        ' 150 gives 300. A starting reading of 0 keeps the range it has.
+        If meter.Value > 0 Then meter.MaxValue = (meter.Value * 2)
 
         led.Text = CalculateWatt_PerPlug(_PlugID)
         Ticks = 0

@@ -91,6 +91,10 @@ Public Class WUCHomeSettings
     End Sub
 
     Private Sub LoadZonestoNavBar()
+        ' The old buttons are disposed, not only removed, so their window handles are freed.
+        For Each btn In ZonesPanel.Controls.Cast(Of Control).ToList
+            btn.Dispose()
+        Next
         ZonesPanel.Controls.Clear()
 
         'Load Zones
@@ -113,12 +117,11 @@ Public Class WUCHomeSettings
         End Using
 
         txt_zonefloor.Items.Clear()
-        ' At least one floor is needed. With FLOORS below 1 the list stays empty and SelectedIndex
-        ' = 0 throws.
+        ' With FLOORS below 1 (or no House row) the list stays empty and nothing is selected.
         For I As Integer = 1 To iHouse.FLOORS
             txt_zonefloor.Items.Add(I.ToString)
         Next
-        txt_zonefloor.SelectedIndex = 0
+        If txt_zonefloor.Items.Count > 0 Then txt_zonefloor.SelectedIndex = 0
 
         ' Saving stays off until a zone is opened or added, so the drawing and iZone match.
         btnZoneSave.Enabled = False
@@ -256,6 +259,10 @@ Public Class WUCHomeSettings
 
 
     Private Sub LoadSocketstoNavBar()
+        ' The old buttons are disposed, not only removed, so their window handles are freed.
+        For Each btn In PlugsPanel.Controls.Cast(Of Control).ToList
+            btn.Dispose()
+        Next
         PlugsPanel.Controls.Clear()
 
         Using db As New talraTroModel.talraTroEntities

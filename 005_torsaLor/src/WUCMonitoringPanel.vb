@@ -34,6 +34,10 @@ Public Class WUCMonitoringPanel
 
     Private Sub LoadZonestoNavBar()
         ' The buttons are rebuilt on every call, so reloading does not add duplicates.
+        ' The old buttons are disposed, not only removed, so their window handles are freed.
+        For Each btn In ZonesPanel.Controls.Cast(Of Control).ToList
+            btn.Dispose()
+        Next
         ZonesPanel.Controls.Clear()
         Using _talraTroEntities As New talraTroModel.talraTroEntities
             Dim ZONElst = From c In _talraTroEntities.ZONES
@@ -70,6 +74,10 @@ Public Class WUCMonitoringPanel
     End Sub
 
     Private Sub LoadSocketstoNavBar()
+        ' The old buttons are disposed, not only removed, so their window handles are freed.
+        For Each btn In PlugsPanel.Controls.Cast(Of Control).ToList
+            btn.Dispose()
+        Next
         PlugsPanel.Controls.Clear()
         Using _talraTroEntities As New talraTroModel.talraTroEntities
             Dim PlugsLst = From c In _talraTroEntities.PLUGS Where c.ZONES.ID = iZone
@@ -141,10 +149,11 @@ Public Class WUCMonitoringPanel
     End Sub
 
     ''' <summary>
-    ''' Requires PlugID to have been set by a plug button or a diagram selection.
+    ''' Does nothing until PlugID is set by a plug button or a diagram selection.
     ''' </summary>
     Private Sub btnOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOn.Click
         Dim Plug_CODE As Integer
+        If Me.PlugID Is Nothing Then Exit Sub
         Using _talraTroEntities As New talraTroModel.talraTroEntities
             Dim oPlug = (From c In _talraTroEntities.PLUGS Where c.ID = Me.PlugID).First
             oPlug.STATUS = True
@@ -166,6 +175,7 @@ Public Class WUCMonitoringPanel
 
     Private Sub btnOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOff.Click
         Dim Plug_CODE As Integer
+        If Me.PlugID Is Nothing Then Exit Sub
         Using _talraTroEntities As New talraTroModel.talraTroEntities
             Dim oPlug = (From c In _talraTroEntities.PLUGS Where c.ID = Me.PlugID).First
             oPlug.STATUS = False
@@ -184,6 +194,8 @@ Public Class WUCMonitoringPanel
 
     Private Sub Dimmer_KnobChangeValue(ByVal sender As Object, ByVal e As LBSoft.IndustrialCtrls.Knobs.LBKnobEventArgs) Handles Dimmer.KnobChangeValue
         Dim Plug_CODE As Integer
+        ' No plug is picked yet: there is nothing to dim.
+        If Me.PlugID Is Nothing Then Exit Sub
         Using _talraTroEntities As New talraTroModel.talraTroEntities
             Dim oPlug = (From c In _talraTroEntities.PLUGS Where c.ID = Me.PlugID).First
             Plug_CODE = oPlug.CODE

@@ -25,8 +25,8 @@ Public Class ZoneEnergy
     Public Sub StartMonitoring()
         meter.Value = Calculations.Watt_PerZone(_ZoneID)
         ' The dial's full scale is twice the first reading, so 300 W gives 0 to 600. A first
-        ' reading of 0 leaves a zero-width scale.
-        meter.MaxValue = meter.Value * 2
+        ' reading of 0 keeps the scale it has.
+        If meter.Value > 0 Then meter.MaxValue = meter.Value * 2
         led.Text = Calculations.CalculateWatt_PerZone(_ZoneID)
         Timer1.Start()
     End Sub
