@@ -40,8 +40,8 @@ Public Class Main
                 cmbZones.Items.Add(zoneArr(i - 1))
             Next
             lblHome.Text = client.GetHomeEnergy.ToString + " Watts"
-            ' This raises cmbZones_SelectedIndexChanged, which loads the plugs inside this Try.
-            ' With no zones it throws, so "Connected" is not shown.
+            ' This raises cmbZones_SelectedIndexChanged, which loads the plugs and shows its own
+            ' errors. With no zones it throws, so "Connected" is not shown.
             cmbZones.SelectedIndex = 0
             MsgBox("Connected")
         Catch x As Exception
@@ -50,14 +50,18 @@ Public Class Main
     End Sub
 
     Private Sub cmbZones_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbZones.SelectedIndexChanged
-        cmbPlugs.Items.Clear()
-        ' Zone entries must parse as integers, or this throws.
-        ActiveZoneID = Integer.Parse(cmbZones.Text)
-        Plugs = client.GetPlugs(Integer.Parse(cmbZones.Text)).ToList
-        For i As Integer = 1 To Plugs.Count
-            cmbPlugs.Items.Add(Plugs(i - 1).name)
-        Next
-        lblZone.Text = client.GetZoneEnergy(Integer.Parse(cmbZones.Text)).ToString + " Watts"
+        Try
+            cmbPlugs.Items.Clear()
+            ' Zone entries must parse as integers, or this throws.
+            ActiveZoneID = Integer.Parse(cmbZones.Text)
+            Plugs = client.GetPlugs(Integer.Parse(cmbZones.Text)).ToList
+            For i As Integer = 1 To Plugs.Count
+                cmbPlugs.Items.Add(Plugs(i - 1).name)
+            Next
+            lblZone.Text = client.GetZoneEnergy(Integer.Parse(cmbZones.Text)).ToString + " Watts"
+        Catch x As Exception
+            MessageBox.Show(x.Message)
+        End Try
     End Sub
 
     Private Sub cmbPlugs_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPlugs.SelectedIndexChanged
@@ -68,10 +72,21 @@ Public Class Main
     End Sub
 
     Private Sub btnOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOn.Click
-        client.PlugON(ActivePlugID, ActiveZoneID)
+        ' Nothing to switch before Connect.
+        If client Is Nothing Then Exit Sub
+        Try
+            client.PlugON(ActivePlugID, ActiveZoneID)
+        Catch x As Exception
+            MessageBox.Show(x.Message)
+        End Try
     End Sub
 
     Private Sub btnOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOff.Click
-        client.PlugOFF(ActivePlugID, ActiveZoneID)
+        If client Is Nothing Then Exit Sub
+        Try
+            client.PlugOFF(ActivePlugID, ActiveZoneID)
+        Catch x As Exception
+            MessageBox.Show(x.Message)
+        End Try
     End Sub
 End Class

@@ -1,6 +1,7 @@
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.ServiceModel
+Imports System.Windows.Forms
 Imports talraTro_Mobile
 Imports Xunit
 
@@ -74,5 +75,48 @@ Public Class HouseSettingsClientTests
         Dim port = CType(listener.LocalEndpoint, IPEndPoint).Port
         listener.Stop()
         Assert.Throws(Of EndpointNotFoundException)(Function() Client(Address.Replace(":8000", ":" & port)).GetZones())
+    End Sub
+End Class
+
+''' <summary>
+''' Main as the user drives it, with the service started and stopped here.
+''' </summary>
+Public Class MainTests
+
+    ' Runs the action, closing each message box it shows; returns how many it showed.
+    Private Shared Function MessagesShown(ByVal action As Action) As Integer
+        Dim shown = 0
+        Using closer As New Timer With {.Interval = 200}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList
+                                            shown += 1
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            action()
+        End Using
+        Return shown
+    End Function
+
+    <Fact>
+    Public Sub OnAndOffBeforeConnectDoNothing_ServiceErrorsAreShown()
+        Using form As New Main
+            form.Show()
+            form.btnOn.PerformClick()
+            form.btnOff.PerformClick()
+
+            AddLampAndFan()
+            Dim server = StartServer(Sub() HouseSettingsClientTests.Client(HouseSettingsClientTests.Address).GetZones())
+            Try
+                ' "Connected"
+                Assert.Equal(1, MessagesShown(Sub() form.btnConnect.PerformClick()))
+            Finally
+                server.Dispose()
+            End Try
+            ' the service is gone
+            Assert.Equal(1, MessagesShown(Sub() form.cmbZones.SelectedIndex = 1))
+            Assert.Equal(1, MessagesShown(Sub() form.btnOn.PerformClick()))
+        End Using
     End Sub
 End Class
