@@ -67,8 +67,12 @@ Public Class Main
     Private Sub cmbPlugs_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPlugs.SelectedIndexChanged
         ' Plugs and cmbPlugs are filled in the same order, so the index maps to the same plug; an
         ' index of -1 would throw.
-        ActivePlugID = Plugs(cmbPlugs.SelectedIndex).id
-        lblPlug.Text = client.GetPlugEnergy(ActivePlugID).ToString + " Watts"
+        Try
+            ActivePlugID = Plugs(cmbPlugs.SelectedIndex).id
+            lblPlug.Text = client.GetPlugEnergy(ActivePlugID).ToString + " Watts"
+        Catch x As Exception
+            MessageBox.Show(x.Message)
+        End Try
     End Sub
 
     Private Sub btnOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOn.Click

@@ -115,6 +115,7 @@ Public Class MainTests
                 server.Dispose()
             End Try
             ' the service is gone
+            Assert.Equal(1, MessagesShown(Sub() form.cmbPlugs.SelectedIndex = 0))
             Assert.Equal(1, MessagesShown(Sub() form.cmbZones.SelectedIndex = 1))
             Assert.Equal(1, MessagesShown(Sub() form.btnOn.PerformClick()))
         End Using
