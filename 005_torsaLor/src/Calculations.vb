@@ -22,8 +22,9 @@ Public Class Calculations
             Dim query = From c In ctx.PLUGS Where c.ID = Plug_ID Select c
             ' First throws if no plug has this ID, so callers must pass an existing plug ID.
             Dim p As talraTroModel.PLUGS = query.First
-            Dim query3 = StateChanges(ctx, Plug_ID, DateTime.MinValue).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True))
-            Dim query2 = StateChanges(ctx, Plug_ID, DateTime.MinValue).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False))
+            Dim changes = StateChanges(ctx, Plug_ID, DateTime.MinValue)
+            Dim query3 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True))
+            Dim query2 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False))
 
             Dim diff As Long
             Dim diff_hour As Double
@@ -102,8 +103,9 @@ Public Class Calculations
             Dim p As talraTroModel.PLUGS = query.First
             ' Today is matched by comparing short date strings in the current culture's format, so
             ' rows match on calendar date only.
-            Dim query3 = StateChanges(ctx, Plug_ID, DateTime.Today).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
-            Dim query2 = StateChanges(ctx, Plug_ID, DateTime.Today).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
+            Dim changes = StateChanges(ctx, Plug_ID, DateTime.Today)
+            Dim query3 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
+            Dim query2 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
 
             Dim diff As Long
             Dim diff_hour As Double
@@ -149,8 +151,9 @@ Public Class Calculations
             ' The day count runs from the event date to today's midnight, so events from today
             ' back 30 days (31 dates) pass, and future-dated events give a negative count and pass
             ' too.
-            Dim query3 = StateChanges(ctx, Plug_ID, DateAndTime.Now.Date.AddDays(-30)).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
-            Dim query2 = StateChanges(ctx, Plug_ID, DateAndTime.Now.Date.AddDays(-30)).Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
+            Dim changes = StateChanges(ctx, Plug_ID, DateAndTime.Now.Date.AddDays(-30))
+            Dim query3 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
+            Dim query2 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
 
             Dim diff As Long
             Dim diff_hour As Double
