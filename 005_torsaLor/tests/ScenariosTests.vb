@@ -33,12 +33,6 @@ Public Class ScenariosTests
         Return t.AddMilliseconds(-t.Millisecond)
     End Function
 
-    ' Waits for the middle of a second: monitors started then tick mid-second, where a tick that comes
-    ' a little over 1 s after the last one can't skip the scenario's second.
-    Private Shared Sub WaitMidSecond()
-        Threading.Thread.Sleep((1500 - Date.Now.Millisecond) Mod 1000)
-    End Sub
-
     ' Runs the message loop until past the scenario's second.
     Private Shared Sub PumpPast(t As Date)
         Pump((t - Date.Now).TotalSeconds + 1.2)
@@ -134,7 +128,6 @@ Public Class ScenariosTests
             frm.chcEnabled.Checked = True
             frm.btnActivePlug.PerformClick()
             frm.btnSave.PerformClick()
-            WaitMidSecond()
             frm.btnExit.PerformClick()
         End Using
         PumpPast(t)
@@ -189,7 +182,6 @@ Public Class ScenariosTests
         earlier.StopScenarios()
         Dim monitor As New ScenariosMonitor
         Try
-            WaitMidSecond()
             monitor.StartScenarios()
             PumpPast(t)
         Finally
