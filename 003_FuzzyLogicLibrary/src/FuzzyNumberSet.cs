@@ -264,25 +264,26 @@ namespace Fuzzy_Logic_Library
 		{
 			// In every parameter overload, a bound of 0 in FuzzySetParameters means "no bound":
 			// the element's own field is used instead, so that check always passes. For example,
-			// SetOneMaxMembership 0 gives s1maxn equal to the element's Membership, and Membership
-			// <= s1maxn is true. A real bound of exactly 0 therefore cannot be expressed.
+			// SetOneMaxMembership 0 gives setOneMaxMembership equal to the element's Membership,
+			// and Membership <= setOneMaxMembership is true. A real bound of exactly 0 therefore
+			// cannot be expressed.
 			FuzzyNumberSet Result=new FuzzyNumberSet();
-			double s1miR,
-				s1miin,
-				s1maxn,
-				s1miiN,
-				s1maxN,
-				s1miIn,
-				s1maxI,
-				s1miim,
-				s1maxm,
-				s1miil,
-				s1miiLn,
-				s1maxLn,
-				s1miio,
-				s1maxo,
-				s1miip,
-				s1maxp;
+			double setOneMinMembership,
+				setOneMaxMinimum,
+				setOneMaxMembership,
+				setOneMinMaximum,
+				setOneMaxMaximum,
+				setOneMinNumber,
+				setOneMaxNumber,
+				setOneMinMinimum,
+				setTwoMaxMembership,
+				setTwoMaxMinimum,
+				setTwoMinMembership,
+				setTwoMaxNumber,
+				setTwoMinMaximum,
+				setTwoMaxMaximum,
+				setTwoMinMinimum,
+				setTwoMinNumber;
 
 
 			// First pass: copy each item of this set whose Membership, Maximum, Minimum and Number
@@ -291,79 +292,79 @@ namespace Fuzzy_Logic_Library
 			{
 				if (setParams.SetOneMaxMembership == 0) 
 				{
-					s1maxn =  ((FuzzyNumber) this.FuzzyArray[i]).Membership;
+					setOneMaxMembership =  ((FuzzyNumber) this.FuzzyArray[i]).Membership;
 				}
 				else
 				{
-					s1maxn=setParams.SetOneMaxMembership;
+					setOneMaxMembership=setParams.SetOneMaxMembership;
 				}
 				if (setParams.SetOneMaxMinimum == 0) 
 				{
-					s1miin = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
+					setOneMaxMinimum = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
 				}
 				else
 				{
-					s1miin=setParams.SetOneMaxMinimum;
+					setOneMaxMinimum=setParams.SetOneMaxMinimum;
 				}
 				if (setParams.SetOneMaxNumber == 0) 
 				{
-					s1maxI = ((FuzzyNumber) this.FuzzyArray[i]).Number;
+					setOneMaxNumber = ((FuzzyNumber) this.FuzzyArray[i]).Number;
 				}
 				else
 				{
-					s1maxI=setParams.SetOneMaxNumber;
+					setOneMaxNumber=setParams.SetOneMaxNumber;
 				}
 
 				if (setParams.SetOneMinMaximum == 0) 
 				{
-					s1miiN = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
+					setOneMinMaximum = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
 				}
 				else
 				{
-					s1miiN=setParams.SetOneMinMaximum;
+					setOneMinMaximum=setParams.SetOneMinMaximum;
 				}
 				if (setParams.SetOneMaxMaximum == 0) 
 				{
-					s1maxN = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
+					setOneMaxMaximum = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
 				}
 				else
 				{
-					s1maxN=setParams.SetOneMaxMaximum;
+					setOneMaxMaximum=setParams.SetOneMaxMaximum;
 				}
 
 				if (setParams.SetOneMinMembership == 0) 
 				{
-					s1miR = ((FuzzyNumber) this.FuzzyArray[i]).Membership;
+					setOneMinMembership = ((FuzzyNumber) this.FuzzyArray[i]).Membership;
 				}
 				else
 				{
-					s1miR=setParams.SetOneMinMembership;
+					setOneMinMembership=setParams.SetOneMinMembership;
 				}
 				if (setParams.SetOneMinMinimum == 0) 
 				{
-					s1miim = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
+					setOneMinMinimum = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
 				}
 				else
 				{
-					s1miim=setParams.SetOneMinMinimum;
+					setOneMinMinimum=setParams.SetOneMinMinimum;
 				}
 				if (setParams.SetOneMinNumber == 0) 
 				{
-					s1miIn = ((FuzzyNumber) this.FuzzyArray[i]).Number;
+					setOneMinNumber = ((FuzzyNumber) this.FuzzyArray[i]).Number;
 				}
 				else
 				{
-					s1miIn=setParams.SetOneMinNumber;
+					setOneMinNumber=setParams.SetOneMinNumber;
 				}
 
-				if (((FuzzyNumber) this.FuzzyArray[i]).Membership <= s1maxn && 
-					((FuzzyNumber) this.FuzzyArray[i]).Maximum <= s1maxN && 
-					((FuzzyNumber) this.FuzzyArray[i]).Minimum <= s1miin && 
-					((FuzzyNumber) this.FuzzyArray[i]).Number <= s1maxI && 
-					((FuzzyNumber) this.FuzzyArray[i]).Membership >= s1miR && 
-					((FuzzyNumber) this.FuzzyArray[i]).Maximum >= s1miiN && 
-					((FuzzyNumber) this.FuzzyArray[i]).Minimum >= s1miim && 
-					((FuzzyNumber) this.FuzzyArray[i]).Number >= s1miIn)
+				if (((FuzzyNumber) this.FuzzyArray[i]).Membership <= setOneMaxMembership && 
+					((FuzzyNumber) this.FuzzyArray[i]).Maximum <= setOneMaxMaximum && 
+					((FuzzyNumber) this.FuzzyArray[i]).Minimum <= setOneMaxMinimum && 
+					((FuzzyNumber) this.FuzzyArray[i]).Number <= setOneMaxNumber && 
+					((FuzzyNumber) this.FuzzyArray[i]).Membership >= setOneMinMembership && 
+					((FuzzyNumber) this.FuzzyArray[i]).Maximum >= setOneMinMaximum && 
+					((FuzzyNumber) this.FuzzyArray[i]).Minimum >= setOneMinMinimum && 
+					((FuzzyNumber) this.FuzzyArray[i]).Number >= setOneMinNumber)
 				{
 					Result[Result.Count+1] = new FuzzyNumber((FuzzyNumber) this.FuzzyArray[i]);
 				}
@@ -375,67 +376,67 @@ namespace Fuzzy_Logic_Library
 			{
 				if (setParams.SetTwoMaxMembership == 0) 
 				{
-					s1maxm =  ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership;
+					setTwoMaxMembership =  ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership;
 				}
 				else
 				{
-					s1maxm=setParams.SetTwoMaxMembership;
+					setTwoMaxMembership=setParams.SetTwoMaxMembership;
 				}
 				if (setParams.SetTwoMaxMinimum == 0) 
 				{
-					s1miil = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum;
+					setTwoMaxMinimum = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum;
 				}
 				else
 				{
-					s1miil=setParams.SetTwoMaxMinimum;
+					setTwoMaxMinimum=setParams.SetTwoMaxMinimum;
 				}
 				if (setParams.SetTwoMaxNumber == 0) 
 				{
-					s1maxLn = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number;
+					setTwoMaxNumber = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number;
 				}
 				else
 				{
-					s1maxLn=setParams.SetTwoMaxNumber;
+					setTwoMaxNumber=setParams.SetTwoMaxNumber;
 				}
 				if (setParams.SetTwoMinMaximum == 0) 
 				{
-					s1miio = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum;
+					setTwoMinMaximum = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum;
 				}
 				else
 				{
-					s1miio=setParams.SetTwoMinMaximum;
+					setTwoMinMaximum=setParams.SetTwoMinMaximum;
 				}
 				if (setParams.SetTwoMaxMaximum == 0) 
 				{
-					s1maxo = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum;
+					setTwoMaxMaximum = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum;
 				}
 				else
 				{
-					s1maxo=setParams.SetTwoMaxMaximum;
+					setTwoMaxMaximum=setParams.SetTwoMaxMaximum;
 				}
 				if (setParams.SetTwoMinMembership == 0) 
 				{
-					s1miiLn = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership;
+					setTwoMinMembership = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership;
 				}
 				else
 				{
-					s1miiLn=setParams.SetTwoMinMembership;
+					setTwoMinMembership=setParams.SetTwoMinMembership;
 				}
 				if (setParams.SetTwoMinMinimum == 0) 
 				{
-					s1miip = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum;
+					setTwoMinMinimum = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum;
 				}
 				else
 				{
-					s1miip=setParams.SetTwoMinMinimum;
+					setTwoMinMinimum=setParams.SetTwoMinMinimum;
 				}
 				if (setParams.SetTwoMinNumber == 0) 
 				{
-					s1maxp = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number;
+					setTwoMinNumber = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number;
 				}
 				else
 				{
-					s1maxp=setParams.SetTwoMinNumber;
+					setTwoMinNumber=setParams.SetTwoMinNumber;
 				}
 
 				
@@ -445,88 +446,88 @@ namespace Fuzzy_Logic_Library
 				{
 					if (setParams.SetOneMaxMembership == 0) 
 					{
-						s1maxn =  ((FuzzyNumber) this.FuzzyArray[j]).Membership;
+						setOneMaxMembership =  ((FuzzyNumber) this.FuzzyArray[j]).Membership;
 					}
 					else
 					{
-						s1maxn=setParams.SetOneMaxMembership;
+						setOneMaxMembership=setParams.SetOneMaxMembership;
 					}
 					if (setParams.SetOneMaxMinimum == 0) 
 					{
-						s1miin = ((FuzzyNumber) this.FuzzyArray[j]).Minimum;
+						setOneMaxMinimum = ((FuzzyNumber) this.FuzzyArray[j]).Minimum;
 					}
 					else
 					{
-						s1miin=setParams.SetOneMaxMinimum;
+						setOneMaxMinimum=setParams.SetOneMaxMinimum;
 					}
 					if (setParams.SetOneMaxNumber == 0) 
 					{
-						s1maxI = ((FuzzyNumber) this.FuzzyArray[j]).Number;
+						setOneMaxNumber = ((FuzzyNumber) this.FuzzyArray[j]).Number;
 					}
 					else
 					{
-						s1maxI=setParams.SetOneMaxNumber;
+						setOneMaxNumber=setParams.SetOneMaxNumber;
 					}
 
 					if (setParams.SetOneMinMaximum == 0) 
 					{
-						s1miiN = ((FuzzyNumber) this.FuzzyArray[j]).Maximum;
+						setOneMinMaximum = ((FuzzyNumber) this.FuzzyArray[j]).Maximum;
 					}
 					else
 					{
-						s1miiN=setParams.SetOneMinMaximum;
+						setOneMinMaximum=setParams.SetOneMinMaximum;
 					}
 					if (setParams.SetOneMaxMaximum == 0) 
 					{
-						s1maxN = ((FuzzyNumber) this.FuzzyArray[j]).Maximum;
+						setOneMaxMaximum = ((FuzzyNumber) this.FuzzyArray[j]).Maximum;
 					}
 					else
 					{
-						s1maxN=setParams.SetOneMaxMaximum;
+						setOneMaxMaximum=setParams.SetOneMaxMaximum;
 					}
 
 					if (setParams.SetOneMinMembership == 0) 
 					{
-						s1miR = ((FuzzyNumber) this.FuzzyArray[j]).Membership;
+						setOneMinMembership = ((FuzzyNumber) this.FuzzyArray[j]).Membership;
 					}
 					else
 					{
-						s1miR=setParams.SetOneMinMembership;
+						setOneMinMembership=setParams.SetOneMinMembership;
 					}
 					if (setParams.SetOneMinMinimum == 0) 
 					{
-						s1miim = ((FuzzyNumber) this.FuzzyArray[j]).Minimum;
+						setOneMinMinimum = ((FuzzyNumber) this.FuzzyArray[j]).Minimum;
 					}
 					else
 					{
-						s1miim=setParams.SetOneMinMinimum;
+						setOneMinMinimum=setParams.SetOneMinMinimum;
 					}
 					if (setParams.SetOneMinNumber == 0) 
 					{
-						s1miIn = ((FuzzyNumber) this.FuzzyArray[j]).Number;
+						setOneMinNumber = ((FuzzyNumber) this.FuzzyArray[j]).Number;
 					}
 					else
 					{
-						s1miIn=setParams.SetOneMinNumber;
+						setOneMinNumber=setParams.SetOneMinNumber;
 					}
 					// The IsInSet test keeps an item from being appended again when several items
 					// of this set pair with it.
-					if (((FuzzyNumber) this.FuzzyArray[j]).Maximum >= s1miiN &&
-						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum >= s1miio &&
-						((FuzzyNumber) this.FuzzyArray[j]).Maximum <= s1maxN && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum <= s1maxo && 
-						((FuzzyNumber) this.FuzzyArray[j]).Membership >= s1miR && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership >= s1miiLn &&
-						((FuzzyNumber) this.FuzzyArray[j]).Membership <= s1maxn && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership <= s1maxm && 
-						((FuzzyNumber) this.FuzzyArray[j]).Minimum >= s1miim && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum >= s1miip &&
-						((FuzzyNumber) this.FuzzyArray[j]).Minimum <= s1miin && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum <= s1miil && 
-						((FuzzyNumber) this.FuzzyArray[j]).Number >= s1miIn && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number >= s1maxp &&
-						((FuzzyNumber) this.FuzzyArray[j]).Number <= s1maxI && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number <= s1maxLn && 
+					if (((FuzzyNumber) this.FuzzyArray[j]).Maximum >= setOneMinMaximum &&
+						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum >= setTwoMinMaximum &&
+						((FuzzyNumber) this.FuzzyArray[j]).Maximum <= setOneMaxMaximum && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum <= setTwoMaxMaximum && 
+						((FuzzyNumber) this.FuzzyArray[j]).Membership >= setOneMinMembership && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership >= setTwoMinMembership &&
+						((FuzzyNumber) this.FuzzyArray[j]).Membership <= setOneMaxMembership && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership <= setTwoMaxMembership && 
+						((FuzzyNumber) this.FuzzyArray[j]).Minimum >= setOneMinMinimum && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum >= setTwoMinMinimum &&
+						((FuzzyNumber) this.FuzzyArray[j]).Minimum <= setOneMaxMinimum && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum <= setTwoMaxMinimum && 
+						((FuzzyNumber) this.FuzzyArray[j]).Number >= setOneMinNumber && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number >= setTwoMinNumber &&
+						((FuzzyNumber) this.FuzzyArray[j]).Number <= setOneMaxNumber && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number <= setTwoMaxNumber && 
 						!Result.IsInSet(((FuzzyNumber) fuzzySet.FuzzyArray[i])))
 					{
 						Result[Result.Count+1] = new FuzzyNumber((FuzzyNumber) fuzzySet.FuzzyArray[i]);
@@ -573,94 +574,95 @@ namespace Fuzzy_Logic_Library
 		public FuzzyNumberSet Intersection(FuzzyNumberSet fuzzySet, FuzzySetParameters setParams)
 		{
 			// Besides each element passing its own bounds, the resolved bounds of set one must lie
-			// inside those of set two. With all parameters 0, s1miiN >= s1miio and s1maxN <=
-			// s1maxo together mean the two Maximum values are equal, and the same holds for
-			// Membership, Minimum and Number, so the result reduces to the plain Intersection.
+			// inside those of set two. With all parameters 0, setOneMinMaximum >= setTwoMinMaximum
+			// and setOneMaxMaximum <= setTwoMaxMaximum together mean the two Maximum values are
+			// equal, and the same holds for Membership, Minimum and Number, so the result reduces
+			// to the plain Intersection.
 			FuzzyNumberSet Result=new FuzzyNumberSet();
-			double s1miR,
-				s1maxn,
-				s1miin,
-				s1maxm,
-				s1miil,
-				s1miim,
-				s1maxI,
-				s1maxLn,
-				s1miIn,
-				s1miiN,
-				s1maxN,
-				s1miiLn,
-				s1miio,
-				s1maxo,
-				s1miip,
-				s1maxq;
+			double setOneMinMembership,
+				setOneMaxMembership,
+				setOneMaxMinimum,
+				setTwoMaxMembership,
+				setTwoMaxMinimum,
+				setOneMinMinimum,
+				setOneMaxNumber,
+				setTwoMaxNumber,
+				setOneMinNumber,
+				setOneMinMaximum,
+				setOneMaxMaximum,
+				setTwoMinMembership,
+				setTwoMinMaximum,
+				setTwoMaxMaximum,
+				setTwoMinMinimum,
+				setTwoMinNumber;
 
 			for (int i = 0; i < this.Count; i++)
 			{	
 				if (setParams.SetOneMaxMembership == 0) 
 				{
-					s1maxn =  ((FuzzyNumber) this.FuzzyArray[i]).Membership;
+					setOneMaxMembership =  ((FuzzyNumber) this.FuzzyArray[i]).Membership;
 				}
 				else
 				{
-					s1maxn=setParams.SetOneMaxMembership;
+					setOneMaxMembership=setParams.SetOneMaxMembership;
 				}
 				if (setParams.SetOneMaxMinimum == 0) 
 				{
-					s1miin = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
+					setOneMaxMinimum = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
 				}
 				else
 				{
-					s1miin=setParams.SetOneMaxMinimum;
+					setOneMaxMinimum=setParams.SetOneMaxMinimum;
 				}
 				if (setParams.SetOneMaxNumber == 0) 
 				{
-					s1maxI = ((FuzzyNumber) this.FuzzyArray[i]).Number;
+					setOneMaxNumber = ((FuzzyNumber) this.FuzzyArray[i]).Number;
 				}
 				else
 				{
-					s1maxI=setParams.SetOneMaxNumber;
+					setOneMaxNumber=setParams.SetOneMaxNumber;
 				}
 
 				if (setParams.SetOneMinMaximum == 0) 
 				{
-					s1miiN = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
+					setOneMinMaximum = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
 				}
 				else
 				{
-					s1miiN=setParams.SetOneMinMaximum;
+					setOneMinMaximum=setParams.SetOneMinMaximum;
 				}
 				if (setParams.SetOneMaxMaximum == 0) 
 				{
-					s1maxN = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
+					setOneMaxMaximum = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
 				}
 				else
 				{
-					s1maxN=setParams.SetOneMaxMaximum;
+					setOneMaxMaximum=setParams.SetOneMaxMaximum;
 				}
 
 				if (setParams.SetOneMinMembership == 0) 
 				{
-					s1miR = ((FuzzyNumber) this.FuzzyArray[i]).Membership;
+					setOneMinMembership = ((FuzzyNumber) this.FuzzyArray[i]).Membership;
 				}
 				else
 				{
-					s1miR=setParams.SetOneMinMembership;
+					setOneMinMembership=setParams.SetOneMinMembership;
 				}
 				if (setParams.SetOneMinMinimum == 0) 
 				{
-					s1miim = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
+					setOneMinMinimum = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
 				}
 				else
 				{
-					s1miim=setParams.SetOneMinMinimum;
+					setOneMinMinimum=setParams.SetOneMinMinimum;
 				}
 				if (setParams.SetOneMinNumber == 0) 
 				{
-					s1miIn = ((FuzzyNumber) this.FuzzyArray[i]).Number;
+					setOneMinNumber = ((FuzzyNumber) this.FuzzyArray[i]).Number;
 				}
 				else
 				{
-					s1miIn=setParams.SetOneMinNumber;
+					setOneMinNumber=setParams.SetOneMinNumber;
 				}
 
 				// The SetTwo bounds depend on item j, so they are recomputed on every inner
@@ -669,92 +671,92 @@ namespace Fuzzy_Logic_Library
 				{
 					if (setParams.SetTwoMaxMembership == 0) 
 					{
-						s1maxm = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership;
+						setTwoMaxMembership = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership;
 					}
 					else
 					{
-						s1maxm=setParams.SetTwoMaxMembership;
+						setTwoMaxMembership=setParams.SetTwoMaxMembership;
 					}
 					if (setParams.SetTwoMaxMinimum == 0) 
 					{
-						s1miil =((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum;
+						setTwoMaxMinimum =((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum;
 					}
 					else
 					{
-						s1miil=setParams.SetTwoMaxMinimum;
+						setTwoMaxMinimum=setParams.SetTwoMaxMinimum;
 					}
 					if (setParams.SetTwoMaxNumber == 0) 
 					{
-						s1maxLn = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number;
+						setTwoMaxNumber = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number;
 					}
 					else
 					{
-						s1maxLn=setParams.SetTwoMaxNumber;
+						setTwoMaxNumber=setParams.SetTwoMaxNumber;
 					}
 					if (setParams.SetTwoMinMaximum == 0) 
 					{
-						s1miio = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum;
+						setTwoMinMaximum = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum;
 					}
 					else
 					{
-						s1miio=setParams.SetTwoMinMaximum;
+						setTwoMinMaximum=setParams.SetTwoMinMaximum;
 					}
 					if (setParams.SetTwoMaxMaximum == 0) 
 					{
-						s1maxo = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum;
+						setTwoMaxMaximum = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum;
 					}
 					else
 					{
-						s1maxo=setParams.SetTwoMaxMaximum;
+						setTwoMaxMaximum=setParams.SetTwoMaxMaximum;
 					}
 					if (setParams.SetTwoMinMembership == 0) 
 					{
-						s1miiLn = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership;
+						setTwoMinMembership = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership;
 					}
 					else
 					{
-						s1miiLn=setParams.SetTwoMinMembership;
+						setTwoMinMembership=setParams.SetTwoMinMembership;
 					}
 					if (setParams.SetTwoMinMinimum == 0) 
 					{
-						s1miip = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum;
+						setTwoMinMinimum = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum;
 					}
 					else
 					{
-						s1miip=setParams.SetTwoMinMinimum;
+						setTwoMinMinimum=setParams.SetTwoMinMinimum;
 					}
 					if (setParams.SetTwoMinNumber == 0) 
 					{
-						s1maxq = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number;
+						setTwoMinNumber = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number;
 					}
 					else
 					{
-						s1maxq=setParams.SetTwoMinNumber;
+						setTwoMinNumber=setParams.SetTwoMinNumber;
 					}
-					if (((FuzzyNumber) this.FuzzyArray[i]).Maximum >= s1miiN &&
-						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum >= s1miio &&
-						((FuzzyNumber) this.FuzzyArray[i]).Maximum <= s1maxN && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum <= s1maxo && 
-						((FuzzyNumber) this.FuzzyArray[i]).Membership >= s1miR && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership >= s1miiLn &&
-						((FuzzyNumber) this.FuzzyArray[i]).Membership <= s1maxn && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership <= s1maxm && 
-						((FuzzyNumber) this.FuzzyArray[i]).Minimum >= s1miim && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum >= s1miip &&
-						((FuzzyNumber) this.FuzzyArray[i]).Minimum <= s1miin && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum <= s1miil && 
-						((FuzzyNumber) this.FuzzyArray[i]).Number >= s1miIn && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number >= s1maxq &&
-						((FuzzyNumber) this.FuzzyArray[i]).Number <= s1maxI && 
-						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number <= s1maxLn && 
-						s1miiN >= s1miio &&
-						s1maxN <= s1maxo && 
-						s1miR >= s1miiLn && 
-						s1maxn <= s1maxm && 
-						s1miim >= s1miip &&
-						s1miin <= s1miil && 
-						s1miIn >= s1maxq && 
-						s1maxI <= s1maxLn)
+					if (((FuzzyNumber) this.FuzzyArray[i]).Maximum >= setOneMinMaximum &&
+						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum >= setTwoMinMaximum &&
+						((FuzzyNumber) this.FuzzyArray[i]).Maximum <= setOneMaxMaximum && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum <= setTwoMaxMaximum && 
+						((FuzzyNumber) this.FuzzyArray[i]).Membership >= setOneMinMembership && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership >= setTwoMinMembership &&
+						((FuzzyNumber) this.FuzzyArray[i]).Membership <= setOneMaxMembership && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership <= setTwoMaxMembership && 
+						((FuzzyNumber) this.FuzzyArray[i]).Minimum >= setOneMinMinimum && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum >= setTwoMinMinimum &&
+						((FuzzyNumber) this.FuzzyArray[i]).Minimum <= setOneMaxMinimum && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum <= setTwoMaxMinimum && 
+						((FuzzyNumber) this.FuzzyArray[i]).Number >= setOneMinNumber && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number >= setTwoMinNumber &&
+						((FuzzyNumber) this.FuzzyArray[i]).Number <= setOneMaxNumber && 
+						((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number <= setTwoMaxNumber && 
+						setOneMinMaximum >= setTwoMinMaximum &&
+						setOneMaxMaximum <= setTwoMaxMaximum && 
+						setOneMinMembership >= setTwoMinMembership && 
+						setOneMaxMembership <= setTwoMaxMembership && 
+						setOneMinMinimum >= setTwoMinMinimum &&
+						setOneMaxMinimum <= setTwoMaxMinimum && 
+						setOneMinNumber >= setTwoMinNumber && 
+						setOneMaxNumber <= setTwoMaxNumber)
 					{
 						// One copy is added for every matching j, so an item of this set can
 						// appear more than once.
@@ -838,22 +840,22 @@ namespace Fuzzy_Logic_Library
 			// pair.
 			FuzzyNumberSet Result=new FuzzyNumberSet();
 			bool FoundIt=false;
-			double s1miR,
-				s1maxn,
-				s1miin,
-				s1maxm,
-				s1miil,
-				s1miim,
-				s1maxI,
-				s1maxLn,
-				s1miIn,
-				s1miiN,
-				s1maxN,
-				s1miiLn,
-				s1miio,
-				s1maxo,
-				s1miip,
-				s1maxq;
+			double setOneMinMembership,
+				setOneMaxMembership,
+				setOneMaxMinimum,
+				setTwoMaxMembership,
+				setTwoMaxMinimum,
+				setOneMinMinimum,
+				setOneMaxNumber,
+				setTwoMaxNumber,
+				setOneMinNumber,
+				setOneMinMaximum,
+				setOneMaxMaximum,
+				setTwoMinMembership,
+				setTwoMinMaximum,
+				setTwoMaxMaximum,
+				setTwoMinMinimum,
+				setTwoMinNumber;
 
 			//set 1	
 			for (int i = 0; i < this.Count; i++)
@@ -862,149 +864,149 @@ namespace Fuzzy_Logic_Library
 
 				if (setParams.SetOneMaxMembership == 0) 
 				{
-					s1maxn =  ((FuzzyNumber) this.FuzzyArray[i]).Membership;
+					setOneMaxMembership =  ((FuzzyNumber) this.FuzzyArray[i]).Membership;
 				}
 				else
 				{
-					s1maxn=setParams.SetOneMaxMembership;
+					setOneMaxMembership=setParams.SetOneMaxMembership;
 				}
 				if (setParams.SetOneMaxMinimum == 0) 
 				{
-					s1miin = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
+					setOneMaxMinimum = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
 				}
 				else
 				{
-					s1miin=setParams.SetOneMaxMinimum;
+					setOneMaxMinimum=setParams.SetOneMaxMinimum;
 				}
 				if (setParams.SetOneMaxNumber == 0) 
 				{
-					s1maxI = ((FuzzyNumber) this.FuzzyArray[i]).Number;
+					setOneMaxNumber = ((FuzzyNumber) this.FuzzyArray[i]).Number;
 				}
 				else
 				{
-					s1maxI=setParams.SetOneMaxNumber;
+					setOneMaxNumber=setParams.SetOneMaxNumber;
 				}
 
 				if (setParams.SetOneMinMaximum == 0) 
 				{
-					s1miiN = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
+					setOneMinMaximum = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
 				}
 				else
 				{
-					s1miiN=setParams.SetOneMinMaximum;
+					setOneMinMaximum=setParams.SetOneMinMaximum;
 				}
 				if (setParams.SetOneMaxMaximum == 0) 
 				{
-					s1maxN = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
+					setOneMaxMaximum = ((FuzzyNumber) this.FuzzyArray[i]).Maximum;
 				}
 				else
 				{
-					s1maxN=setParams.SetOneMaxMaximum;
+					setOneMaxMaximum=setParams.SetOneMaxMaximum;
 				}
 
 				if (setParams.SetOneMinMembership == 0) 
 				{
-					s1miR = ((FuzzyNumber) this.FuzzyArray[i]).Membership;
+					setOneMinMembership = ((FuzzyNumber) this.FuzzyArray[i]).Membership;
 				}
 				else
 				{
-					s1miR=setParams.SetOneMinMembership;
+					setOneMinMembership=setParams.SetOneMinMembership;
 				}
 				if (setParams.SetOneMinMinimum == 0) 
 				{
-					s1miim = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
+					setOneMinMinimum = ((FuzzyNumber) this.FuzzyArray[i]).Minimum;
 				}
 				else
 				{
-					s1miim=setParams.SetOneMinMinimum;
+					setOneMinMinimum=setParams.SetOneMinMinimum;
 				}
 				if (setParams.SetOneMinNumber == 0) 
 				{
-					s1miIn = ((FuzzyNumber) this.FuzzyArray[i]).Number;
+					setOneMinNumber = ((FuzzyNumber) this.FuzzyArray[i]).Number;
 				}
 				else
 				{
-					s1miIn=setParams.SetOneMinNumber;
+					setOneMinNumber=setParams.SetOneMinNumber;
 				}
 
 				for (int j = 0; j < fuzzySet.Count; j++)
 				{
 					if (setParams.SetTwoMaxMembership == 0) 
 					{
-						s1maxm = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership;
+						setTwoMaxMembership = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership;
 					}
 					else
 					{
-						s1maxm=setParams.SetTwoMaxMembership;
+						setTwoMaxMembership=setParams.SetTwoMaxMembership;
 					}
 					if (setParams.SetTwoMaxMinimum == 0) 
 					{
-						s1miil =((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum;
+						setTwoMaxMinimum =((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum;
 					}
 					else
 					{
-						s1miil=setParams.SetTwoMaxMinimum;
+						setTwoMaxMinimum=setParams.SetTwoMaxMinimum;
 					}
 					if (setParams.SetTwoMaxNumber == 0) 
 					{
-						s1maxLn = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number;
+						setTwoMaxNumber = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number;
 					}
 					else
 					{
-						s1maxLn=setParams.SetTwoMaxNumber;
+						setTwoMaxNumber=setParams.SetTwoMaxNumber;
 					}
 					if (setParams.SetTwoMinMaximum == 0) 
 					{
-						s1miio = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum;
+						setTwoMinMaximum = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum;
 					}
 					else
 					{
-						s1miio=setParams.SetTwoMinMaximum;
+						setTwoMinMaximum=setParams.SetTwoMinMaximum;
 					}
 					if (setParams.SetTwoMaxMaximum == 0) 
 					{
-						s1maxo = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum;
+						setTwoMaxMaximum = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Maximum;
 					}
 					else
 					{
-						s1maxo=setParams.SetTwoMaxMaximum;
+						setTwoMaxMaximum=setParams.SetTwoMaxMaximum;
 					}
 					if (setParams.SetTwoMinMembership == 0) 
 					{
-						s1miiLn = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership;
+						setTwoMinMembership = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Membership;
 					}
 					else
 					{
-						s1miiLn=setParams.SetTwoMinMembership;
+						setTwoMinMembership=setParams.SetTwoMinMembership;
 					}
 					if (setParams.SetTwoMinMinimum == 0) 
 					{
-						s1miip = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum;
+						setTwoMinMinimum = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Minimum;
 					}
 					else
 					{
-						s1miip=setParams.SetTwoMinMinimum;
+						setTwoMinMinimum=setParams.SetTwoMinMinimum;
 					}
 					if (setParams.SetTwoMinNumber == 0) 
 					{
-						s1maxq = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number;
+						setTwoMinNumber = ((FuzzyNumber) fuzzySet.FuzzyArray[j]).Number;
 					}
 					else
 					{
-						s1maxq=setParams.SetTwoMinNumber;
+						setTwoMinNumber=setParams.SetTwoMinNumber;
 					}
 
 					// The two sides are compared in one direction only: set one's bounds must sit
 					// inside set two's. A pair can match here and yet fail the test in the second
 					// pass.
-					if (s1miiN >= s1miio && 
-						s1maxN <= s1maxo && 
-						s1miR >= s1miiLn && 
-						s1maxn <= s1maxm && 
-						s1miim >= s1miip &&
-						s1miin <= s1miil && 
-						s1miIn >= s1maxq && 
-						s1maxI <= s1maxLn)
+					if (setOneMinMaximum >= setTwoMinMaximum && 
+						setOneMaxMaximum <= setTwoMaxMaximum && 
+						setOneMinMembership >= setTwoMinMembership && 
+						setOneMaxMembership <= setTwoMaxMembership && 
+						setOneMinMinimum >= setTwoMinMinimum &&
+						setOneMaxMinimum <= setTwoMaxMinimum && 
+						setOneMinNumber >= setTwoMinNumber && 
+						setOneMaxNumber <= setTwoMaxNumber)
 					{
 						FoundIt = true;
 						j=fuzzySet.Count;
@@ -1022,148 +1024,148 @@ namespace Fuzzy_Logic_Library
 
 				if (setParams.SetTwoMaxMembership == 0) 
 				{
-					s1maxm =  ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership;
+					setTwoMaxMembership =  ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership;
 				}
 				else
 				{
-					s1maxm=setParams.SetTwoMaxMembership;
+					setTwoMaxMembership=setParams.SetTwoMaxMembership;
 				}
 				if (setParams.SetTwoMaxMinimum == 0) 
 				{
-					s1miil = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum;
+					setTwoMaxMinimum = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum;
 				}
 				else
 				{
-					s1miil=setParams.SetTwoMaxMinimum;
+					setTwoMaxMinimum=setParams.SetTwoMaxMinimum;
 				}
 				if (setParams.SetTwoMaxNumber == 0) 
 				{
-					s1maxLn = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number;
+					setTwoMaxNumber = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number;
 				}
 				else
 				{
-					s1maxLn=setParams.SetTwoMaxNumber;
+					setTwoMaxNumber=setParams.SetTwoMaxNumber;
 				}
 				if (setParams.SetTwoMinMaximum == 0) 
 				{
-					s1miio = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum;
+					setTwoMinMaximum = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum;
 				}
 				else
 				{
-					s1miio=setParams.SetTwoMinMaximum;
+					setTwoMinMaximum=setParams.SetTwoMinMaximum;
 				}
 				if (setParams.SetTwoMaxMaximum == 0) 
 				{
-					s1maxo = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum;
+					setTwoMaxMaximum = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Maximum;
 				}
 				else
 				{
-					s1maxo=setParams.SetTwoMaxMaximum;
+					setTwoMaxMaximum=setParams.SetTwoMaxMaximum;
 				}
 				if (setParams.SetTwoMinMembership == 0) 
 				{
-					s1miiLn = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership;
+					setTwoMinMembership = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Membership;
 				}
 				else
 				{
-					s1miiLn=setParams.SetTwoMinMembership;
+					setTwoMinMembership=setParams.SetTwoMinMembership;
 				}
 				if (setParams.SetTwoMinMinimum == 0) 
 				{
-					s1miip = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum;
+					setTwoMinMinimum = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Minimum;
 				}
 				else
 				{
-					s1miip=setParams.SetTwoMinMinimum;
+					setTwoMinMinimum=setParams.SetTwoMinMinimum;
 				}
 				if (setParams.SetTwoMinNumber == 0) 
 				{
-					s1maxq = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number;
+					setTwoMinNumber = ((FuzzyNumber) fuzzySet.FuzzyArray[i]).Number;
 				}
 				else
 				{
-					s1maxq=setParams.SetTwoMinNumber;
+					setTwoMinNumber=setParams.SetTwoMinNumber;
 				}
 
 				for (int j = 0; j < this.Count; j++)
 				{
 					if (setParams.SetOneMaxMembership == 0) 
 					{
-						s1maxn =  ((FuzzyNumber) this.FuzzyArray[j]).Membership;
+						setOneMaxMembership =  ((FuzzyNumber) this.FuzzyArray[j]).Membership;
 					}
 					else
 					{
-						s1maxn=setParams.SetOneMaxMembership;
+						setOneMaxMembership=setParams.SetOneMaxMembership;
 					}
 					if (setParams.SetOneMaxMinimum == 0) 
 					{
-						s1miin = ((FuzzyNumber) this.FuzzyArray[j]).Minimum;
+						setOneMaxMinimum = ((FuzzyNumber) this.FuzzyArray[j]).Minimum;
 					}
 					else
 					{
-						s1miin=setParams.SetOneMaxMinimum;
+						setOneMaxMinimum=setParams.SetOneMaxMinimum;
 					}
 					if (setParams.SetOneMaxNumber == 0) 
 					{
-						s1maxI = ((FuzzyNumber) this.FuzzyArray[j]).Number;
+						setOneMaxNumber = ((FuzzyNumber) this.FuzzyArray[j]).Number;
 					}
 					else
 					{
-						s1maxI=setParams.SetOneMaxNumber;
+						setOneMaxNumber=setParams.SetOneMaxNumber;
 					}
 
 					if (setParams.SetOneMinMaximum == 0) 
 					{
-						s1miiN = ((FuzzyNumber) this.FuzzyArray[j]).Maximum;
+						setOneMinMaximum = ((FuzzyNumber) this.FuzzyArray[j]).Maximum;
 					}
 					else
 					{
-						s1miiN=setParams.SetOneMinMaximum;
+						setOneMinMaximum=setParams.SetOneMinMaximum;
 					}
 					if (setParams.SetOneMaxMaximum == 0) 
 					{
-						s1maxN = ((FuzzyNumber) this.FuzzyArray[j]).Maximum;
+						setOneMaxMaximum = ((FuzzyNumber) this.FuzzyArray[j]).Maximum;
 					}
 					else
 					{
-						s1maxN=setParams.SetOneMaxMaximum;
+						setOneMaxMaximum=setParams.SetOneMaxMaximum;
 					}
 
 					if (setParams.SetOneMinMembership == 0) 
 					{
-						s1miR = ((FuzzyNumber) this.FuzzyArray[j]).Membership;
+						setOneMinMembership = ((FuzzyNumber) this.FuzzyArray[j]).Membership;
 					}
 					else
 					{
-						s1miR=setParams.SetOneMinMembership;
+						setOneMinMembership=setParams.SetOneMinMembership;
 					}
 					if (setParams.SetOneMinMinimum == 0) 
 					{
-						s1miim = ((FuzzyNumber) this.FuzzyArray[j]).Minimum;
+						setOneMinMinimum = ((FuzzyNumber) this.FuzzyArray[j]).Minimum;
 					}
 					else
 					{
-						s1miim=setParams.SetOneMinMinimum;
+						setOneMinMinimum=setParams.SetOneMinMinimum;
 					}
 					if (setParams.SetOneMinNumber == 0) 
 					{
-						s1miIn = ((FuzzyNumber) this.FuzzyArray[j]).Number;
+						setOneMinNumber = ((FuzzyNumber) this.FuzzyArray[j]).Number;
 					}
 					else
 					{
-						s1miIn=setParams.SetOneMinNumber;
+						setOneMinNumber=setParams.SetOneMinNumber;
 					}
 
 					// Same containment test as the first pass. Item i of the second set supplies
 					// the SetTwo bounds and item j of this set supplies the SetOne bounds.
-					if (s1miiN >= s1miio && 
-						s1maxN <= s1maxo && 
-						s1miR >= s1miiLn && 
-						s1maxn <= s1maxm && 
-						s1miim >= s1miip &&
-						s1miin <= s1miil && 
-						s1miIn >= s1maxq && 
-						s1maxI <= s1maxLn)
+					if (setOneMinMaximum >= setTwoMinMaximum && 
+						setOneMaxMaximum <= setTwoMaxMaximum && 
+						setOneMinMembership >= setTwoMinMembership && 
+						setOneMaxMembership <= setTwoMaxMembership && 
+						setOneMinMinimum >= setTwoMinMinimum &&
+						setOneMaxMinimum <= setTwoMaxMinimum && 
+						setOneMinNumber >= setTwoMinNumber && 
+						setOneMaxNumber <= setTwoMaxNumber)
 					{
 						FoundIt = true;
 						j=Count;
