@@ -16,22 +16,21 @@ Public Class Calculations
 
     Public Shared Function CalculateWatt_PerPlug(ByVal Plug_ID As String) As Double '' (Watt*time, based on log status)
         Dim Watt_time As Double = 0.0 'for both ON and OFF status
-        Dim kwh As Double
         Using ctx As New talraTroModel.talraTroEntities
 
             Dim query = From c In ctx.PLUGS Where c.ID = Plug_ID Select c
             ' First throws if no plug has this ID, so callers must pass an existing plug ID.
             Dim p As talraTroModel.PLUGS = query.First
             Dim changes = StateChanges(ctx, Plug_ID, DateTime.MinValue)
-            Dim query3 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True))
-            Dim query2 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False))
+            Dim query_ON = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True))
+            Dim query_OFF = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False))
 
             Dim diff As Long
             Dim diff_hour As Double
-            For i As Integer = 0 To query3.Count - 1
-                If query2.Count > i Then
-                    Dim time_ON As DateTime = query3(i).DATE
-                    Dim time_OFF As DateTime = query2(i).DATE
+            For i As Integer = 0 To query_ON.Count - 1
+                If query_OFF.Count > i Then
+                    Dim time_ON As DateTime = query_ON(i).DATE
+                    Dim time_OFF As DateTime = query_OFF(i).DATE
                     ' ON and OFF rows strictly alternate in StateChanges, so the i-th OFF ends the
                     ' i-th ON.
                     diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
@@ -41,7 +40,7 @@ Public Class Calculations
                     Watt_time = Watt_time + p.WATT * diff_hour
 
                 Else
-                    Dim time_ON As DateTime = query3(i).DATE
+                    Dim time_ON As DateTime = query_ON(i).DATE
                     Dim time_OFF As DateTime = DateTime.Now
                     diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
                     diff_hour = diff / 3600.0
@@ -50,11 +49,9 @@ Public Class Calculations
 
             Next
 
-            ' The sum is watts times hours, that is watt-hours, despite the variable name.
-            kwh = Watt_time
         End Using
 
-        Return kwh
+        Return Watt_time
     End Function
 
     ''' <summary>
@@ -76,18 +73,14 @@ Public Class Calculations
     '''''''''''''
 
     Public Shared Function Watt_PerPlug(ByVal Plug_ID As String) As Double
-        Dim Watt_time As Double = 0.0
-        Dim kwh As Double
         Using ctx As New talraTroModel.talraTroEntities
 
             Dim query = From c In ctx.PLUGS Where c.ID = Plug_ID Select c
             Dim p As talraTroModel.PLUGS = query.First
             ' This is the rated load in watts, with no time factor.
-            kwh = p.WATT
+            Return p.WATT
 
         End Using
-
-        Return kwh
     End Function
 
     '''''''''''''
@@ -96,7 +89,6 @@ Public Class Calculations
     '''''''''''''
     Public Shared Function CalculateWatt_PerPlug_perDay(ByVal Plug_ID As String) As Double '' Watt consumed per 24 hours
         Dim Watt_time As Double = 0.0 'for both ON and OFF status    
-        Dim kwhPerDay As Double
         Using ctx As New talraTroModel.talraTroEntities
 
             Dim query = From c In ctx.PLUGS Where c.ID = Plug_ID Select c
@@ -104,23 +96,23 @@ Public Class Calculations
             ' Today is matched by comparing short date strings in the current culture's format, so
             ' rows match on calendar date only.
             Dim changes = StateChanges(ctx, Plug_ID, DateTime.Today)
-            Dim query3 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
-            Dim query2 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
+            Dim query_ON = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
+            Dim query_OFF = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And c.DATE.ToShortDateString = DateTime.Now.ToShortDateString))
 
             Dim diff As Long
             Dim diff_hour As Double
             ' Each Count and each indexed access re-runs the deferred filter over the loaded list.
-            For i As Integer = 0 To query3.Count - 1
+            For i As Integer = 0 To query_ON.Count - 1
 
-                If query2.Count > i Then
-                    Dim time_ON As DateTime = query3(i).DATE
-                    Dim time_OFF As DateTime = query2(i).DATE
+                If query_OFF.Count > i Then
+                    Dim time_ON As DateTime = query_ON(i).DATE
+                    Dim time_OFF As DateTime = query_OFF(i).DATE
                     diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
                     diff_hour = diff / 3600.0
 
                     Watt_time = Watt_time + p.WATT * diff_hour
                 Else
-                    Dim time_ON As DateTime = query3(i).DATE
+                    Dim time_ON As DateTime = query_ON(i).DATE
                     Dim time_OFF As DateTime = DateTime.Now
                     diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
                     diff_hour = diff / 3600.0
@@ -130,10 +122,9 @@ Public Class Calculations
 
             Next
 
-            kwhPerDay = Watt_time
         End Using
 
-        Return kwhPerDay
+        Return Watt_time
     End Function
 
 
@@ -143,7 +134,6 @@ Public Class Calculations
     '''''''''''''
     Public Shared Function CalculateWatt_PerPlug_perMonth(ByVal Plug_ID As String) As Double '' Watt consumed for 30 days
         Dim result As Double = 0.0
-        Dim kwhPerMonth As Double
         Using ctx As New talraTroModel.talraTroEntities
 
             Dim query = From c In ctx.PLUGS Where c.ID = Plug_ID Select c
@@ -152,22 +142,22 @@ Public Class Calculations
             ' back 30 days (31 dates) pass, and future-dated events give a negative count and pass
             ' too.
             Dim changes = StateChanges(ctx, Plug_ID, DateAndTime.Now.Date.AddDays(-30))
-            Dim query3 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
-            Dim query2 = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
+            Dim query_ON = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = True And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
+            Dim query_OFF = changes.Where(Function(c) ((c.PLUG_ID = Plug_ID) And c.ACTION = False And DateDiff(DateInterval.Day, c.DATE, DateAndTime.Now.Date) <= 30))
 
             Dim diff As Long
             Dim diff_hour As Double
-            For i As Integer = 0 To query3.Count - 1
+            For i As Integer = 0 To query_ON.Count - 1
 
-                If query2.Count > i Then
-                    Dim time_ON As DateTime = query3(i).DATE
-                    Dim time_OFF As DateTime = query2(i).DATE
+                If query_OFF.Count > i Then
+                    Dim time_ON As DateTime = query_ON(i).DATE
+                    Dim time_OFF As DateTime = query_OFF(i).DATE
                     diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
                     diff_hour = diff / 3600.0
 
                     result = result + p.WATT * diff_hour
                 Else
-                    Dim time_ON As DateTime = query3(i).DATE
+                    Dim time_ON As DateTime = query_ON(i).DATE
                     Dim time_OFF As DateTime = DateTime.Now
                     diff = DateDiff(DateInterval.Second, time_ON, time_OFF)
                     diff_hour = diff / 3600.0
@@ -176,10 +166,9 @@ Public Class Calculations
                 End If
 
             Next
-            kwhPerMonth = result
         End Using
 
-        Return kwhPerMonth
+        Return result
     End Function
 
     '''''''''''''
