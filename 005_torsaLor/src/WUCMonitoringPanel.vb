@@ -13,9 +13,9 @@ Public Class WUCMonitoringPanel
     Dim PlugID As String
     Private WithEvents Drawfrm As DiagramDesigner.UC_Home
 
-    Private Sub WUCHomeSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub WUCMonitoringPanel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Drawfrm = New DiagramDesigner.UC_Home
-        ElementHost1.Child = CType(Drawfrm, DiagramDesigner.UC_Home)
+        ElementHost1.Child = Drawfrm
         HomeEnergy1.StartMonitoring()
         AddHandler ScenariosMonitor.PlugON, AddressOf Scenario_PlugON
         AddHandler ScenariosMonitor.PlugOFF, AddressOf Scenario_PlugOFF
@@ -61,7 +61,7 @@ Public Class WUCMonitoringPanel
         Dim PNL As iFormControls.iFormGlassButton = CType(sender, iFormControls.iFormGlassButton)
         ' Tag holds the zone ID set in LoadZonestoNavBar, so it parses as an Integer.
         iZone = Integer.Parse(PNL.Tag)
-        ElementHost1.Child = CType(Drawfrm, DiagramDesigner.UC_Home)
+        ElementHost1.Child = Drawfrm
         ' Each zone has its own diagram file named from the zone ID, so zone 3 loads "Zone3.xml".
         Drawfrm.MonitorFile("Zone" + iZone.ToString + ".xml")
         LoadSocketstoNavBar()
