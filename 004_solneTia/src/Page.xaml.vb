@@ -40,7 +40,7 @@ Partial Public Class Page
     Private Sub image2_MouseLeftButtonUp(ByVal sender As System.Object, ByVal e As System.Windows.Input.MouseButtonEventArgs) Handles image2.MouseLeftButtonUp
         ' Relative address, resolved against the hosting page's location; navigating away unloads
         ' this application.
-        Dim url As New system.Uri(System.Windows.Browser.HtmlPage.Document.DocumentUri, "Map.html")
+        Dim url As New System.Uri(System.Windows.Browser.HtmlPage.Document.DocumentUri, "Map.html")
         System.Windows.Browser.HtmlPage.Window.Navigate(url)
     End Sub
 

@@ -105,7 +105,7 @@ Public Class ScenarioCl
                             myplug.ENERGY.Add(myenergy)
                             myentities.SaveChanges()
 
-                            X10Controlling.PlugON(Me.ZonesID(Counter), plug.CODE)
+                            x10Controlling.PlugON(Me.ZonesID(Counter), plug.CODE)
                             RaiseEvent PlugON(Me.ZonesID(Counter), plug.ID)
 
                             Dim mynot As New Notification("Scheduler " + Me.ScenarioID.ToString(), "The device in zone " + Me.ZonesID(Counter).ToString() + " with the ID " + plug.CODE.ToString() + " is ON.", "talraTro_Icon.png")
@@ -127,7 +127,7 @@ Public Class ScenarioCl
                             myplug.ENERGY.Add(myenergy)
                             myentities.SaveChanges()
 
-                            X10Controlling.PlugOFF(Me.ZonesID(Counter), plug.CODE)
+                            x10Controlling.PlugOFF(Me.ZonesID(Counter), plug.CODE)
                             RaiseEvent PlugOFF(Me.ZonesID(Counter), plug.ID)
 
                             Dim mynot As New Notification("Scheduler " + Me.ScenarioID.ToString(), "The device in zone " + Me.ZonesID(Counter).ToString() + " with the ID " + plug.CODE.ToString() + " is OFF.", "talraTro_Icon.png")

@@ -29,8 +29,8 @@ Public Class ScenariosMonitor
     Public Sub StartScenarios()
 
         ' ScenarioCl's events are shared: one handler hears every scenario.
-        AddHandler ScenarioCl.PlugON, AddressOf Scenario_PLugON
-        AddHandler ScenarioCl.PlugOFF, AddressOf Scenario_PLugOFF
+        AddHandler ScenarioCl.PlugON, AddressOf Scenario_PlugON
+        AddHandler ScenarioCl.PlugOFF, AddressOf Scenario_PlugOFF
 
         ' The query runs while the loop iterates, so the context must stay open until the loop
         ' ends.
@@ -52,13 +52,13 @@ Public Class ScenariosMonitor
 
     End Sub
 
-    Public Sub Scenario_PLugON(ByVal ZoneID As Integer, ByVal PlugID As String)
+    Public Sub Scenario_PlugON(ByVal ZoneID As Integer, ByVal PlugID As String)
 
         RaiseEvent PlugON(ZoneID, PlugID)
 
     End Sub
 
-    Public Sub Scenario_PLugOFF(ByVal ZoneID As Integer, ByVal PlugID As String)
+    Public Sub Scenario_PlugOFF(ByVal ZoneID As Integer, ByVal PlugID As String)
 
         RaiseEvent PlugOFF(ZoneID, PlugID)
 
@@ -72,8 +72,8 @@ Public Class ScenariosMonitor
             ScenarioMon.StopMonitoring()
 
         Next
-        RemoveHandler ScenarioCl.PlugON, AddressOf Scenario_PLugON
-        RemoveHandler ScenarioCl.PlugOFF, AddressOf Scenario_PLugOFF
+        RemoveHandler ScenarioCl.PlugON, AddressOf Scenario_PlugON
+        RemoveHandler ScenarioCl.PlugOFF, AddressOf Scenario_PlugOFF
 
 
         ScenariosMonList.Clear()
