@@ -104,7 +104,7 @@ Public Class ScenariosTests
         End Using
     End Sub
 
-    ' The issue's fault: a scenario disabled in the dialog kept switching after it closed.
+    ' A scenario disabled in the dialog stops switching once the dialog closes.
     <Fact>
     Public Sub ClosingTheDialogRestartsTheMonitor()
         Dim t = Soon(6)
